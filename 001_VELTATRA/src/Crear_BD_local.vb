@@ -1,0 +1,184 @@
+Imports MySql.Data.MySqlClient
+Imports System.Math
+
+Public Class Crear_BD_local
+    Private x As Integer
+    Private y As Integer
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        PB.Visible = True
+        PB.Maximum = 100
+        PB.Minimum = 0
+
+
+
+        ' When checked, all database work is skipped and only the server and password are saved
+        ' below.
+        If CheckBox1.Checked = True Then
+
+        Else
+
+            Dim conexion As MySqlConnection
+            Dim conexion_actual As Boolean
+            conexion_actual = True
+
+            Dim Cmd As MySqlCommand
+
+            'Conexion con el servidor las tablas central se alojeraan en el mismo servidor local
+            Dim cadena As String = "server=" & serv.Text & ";uid=root;password=" & pass.Text & ";database="
+            ' No default database is in the connection string, so every statement below names the
+            ' schema explicitly.
+            conexion = New MySqlConnection(cadena)
+            Try
+
+                conexion.Open()
+
+            Catch ex As MySqlException
+
+                MsgBox(ex.Message.ToString)
+                conexion_actual = False
+            End Try
+
+
+            ' If Open failed, the CREATE DATABASE below also fails and the handler exits through
+            ' its Catch.
+            PB.Value = 10
+
+            'Creando la base localmente mandar herror sino se puede crear
+            Dim query As String = "CREATE DATABASE `velnenix_VELTEVIK_Retail_NET_local`;"
+            Cmd = New MySqlCommand
+            Cmd.CommandText = query
+            Cmd.CommandType = CommandType.Text
+            Cmd.Connection = conexion
+
+            Try
+
+                ' This also fails if the schema already exists, so settings are not saved on a
+                ' second run against the same server.
+                Cmd.ExecuteNonQuery()
+            Catch
+                MsgBox("Error de Conexion.")
+                Exit Sub
+            End Try
+
+            PB.Value = 20
+
+
+            'Creando Tablas
+
+            'confiterminales
+            query = "CREATE TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFITERMINALES` (" & _
+                     "  `id` int(11) NULL AUTO_INCREMENT," & _
+                     "  PRIMARY KEY (`id`)" & _
+                    ") ENGINE=InnoDB;"
+
+            Cmd = New MySqlCommand
+            Cmd.CommandText = query
+            Cmd.CommandType = CommandType.Text
+            Cmd.Connection = conexion
+
+            ' Only the CREATE DATABASE step is wrapped in Try, so an exception from here on leaves
+            ' the handler before the settings are saved.
+            Cmd.ExecuteNonQuery()
+
+            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFITERMINALES` ADD COLUMN `IP` varchar(40) NULL DEFAULT NULL;"
+
+            Cmd = New MySqlCommand
+            Cmd.CommandText = query
+            Cmd.CommandType = CommandType.Text
+            Cmd.Connection = conexion
+
+            Cmd.ExecuteNonQuery()
+
+
+            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFITERMINALES` ADD COLUMN `descripcion` varchar(40) NULL DEFAULT NULL;"
+
+            Cmd = New MySqlCommand
+            Cmd.CommandText = query
+            Cmd.CommandType = CommandType.Text
+            Cmd.Connection = conexion
+
+            Cmd.ExecuteNonQuery()
+
+            'conf
+            PB.Value = 40
+
+            query = "CREATE TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFIGURACION` (" & _
+                     "  `id` int(11) NULL AUTO_INCREMENT," & _
+                     "  PRIMARY KEY (`id`)" & _
+                    ") ENGINE=InnoDB;"
+
+            Cmd = New MySqlCommand
+            Cmd.CommandText = query
+            Cmd.CommandType = CommandType.Text
+            Cmd.Connection = conexion
+
+            Cmd.ExecuteNonQuery()
+
+
+            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFIGURACION` ADD COLUMN `VALOR` varchar(40) NULL DEFAULT NULL;"
+
+            Cmd = New MySqlCommand
+            Cmd.CommandText = query
+            Cmd.CommandType = CommandType.Text
+            Cmd.Connection = conexion
+
+            Cmd.ExecuteNonQuery()
+
+
+            'inserto los campos en configuracion
+            For x = 0 To 50 Step 1
+
+                ' The loop runs for x = 0 to 50, inserting 51 empty rows. In the freshly created
+                ' table AUTO_INCREMENT gives them ids 1 to 51, so id 4 exists for the update
+                ' below.
+                query = "INSERT INTO velnenix_VELTEVIK_Retail_NET_local.CONFIGURACION(VALOR) values( '' )"
+
+                Cmd = New MySqlCommand
+                Cmd.CommandText = query
+                Cmd.CommandType = CommandType.Text
+                Cmd.Connection = conexion
+
+                Cmd.ExecuteNonQuery()
+
+            Next
+
+            query = "update velnenix_VELTEVIK_Retail_NET_local.configuracion set valor ='1.21' where id = '4'"
+
+            Cmd = New MySqlCommand
+            Cmd.CommandText = query
+            Cmd.CommandType = CommandType.Text
+            Cmd.Connection = conexion
+
+            Cmd.ExecuteNonQuery()
+
+        End If
+
+
+        ' Both branches reach here, storing the values in the user settings and in form1's fields.
+        My.Settings.pass_local = pass.Text
+        form1.pass_local = pass.Text
+
+        My.Settings.serv_local = serv.Text
+        form1.serv_local = serv.Text
+
+        My.Settings.Save()
+        MsgBox("Proceso Finalizado, es preciso reiniciar el programa", 0 + 0, Nothing)
+        ' The End statement after this ends the process, so the new settings take effect on the
+        ' next start.
+        form1.Close()
+        End
+    End Sub
+
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+    End Sub
+
+    Private Sub CrearBD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+
+    End Sub
+End Class

@@ -1,0 +1,241 @@
+Public Class Form1
+
+    ''' <summary>
+    ''' This is the working directory when the form is created, not necessarily the executable's
+    ''' folder. Every installer, driver and help path below is resolved against it.
+    ''' </summary>
+    Public AppPath As String = System.IO.Directory.GetCurrentDirectory()
+    Dim ruta As String
+
+   
+
+    
+    '---------------------------------'
+    'Instalador de Base de Datos Mysql'
+    '---------------------------------'
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Process.Start returns without waiting for the installer. If the launch fails, for
+        ' example because the file is missing, the error is swallowed and nothing is shown.
+        Try
+            System.Diagnostics.Process.Start(AppPath + "\data\mysqlserver.exe")
+        Catch
+
+        End Try
+    End Sub
+
+    '------------------------------------'
+    'Fin instalador de Base de datos VELTEVIK'
+    '------------------------------------'
+
+
+    '-------------------------'
+    'Instalador de Base de VELTEVIK'
+    '-------------------------'
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Try
+            System.Diagnostics.Process.Start(AppPath + "\data\setup.exe")
+        Catch
+
+        End Try
+
+    End Sub
+
+    '------------------------------'
+    'Fin instalador de Base de VELTEVIK'
+    '------------------------------'
+
+    '-----------------'
+    'Connector Mysql'
+    '-----------------'
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Try
+            System.Diagnostics.Process.Start(AppPath + "\data\MySQLDriverCS.exe")
+        Catch
+
+        End Try
+    End Sub
+
+    '--------------------------'
+    'Fin instalador de Connector'
+    '---------------------------'
+
+    '-----------------'
+    '   Ayuda VELTEVIK     '
+    '-----------------'
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Try
+            Dim RUT As String
+            RUT = AppPath + "\Ayuda VELTEVIK Retail.chm"
+            ' Unlike the installer buttons, a failure here is reported to the operator.
+            Help.ShowHelp(Me, RUT)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error al Cargar ayuda", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+    '--------------------------'
+    'Fin instalador de ayuda'
+    '---------------------------'
+
+
+    '-----------------'
+    'DotNetFramework'
+    '-----------------'
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        Try
+            System.Diagnostics.Process.Start(AppPath + "\data\dotnetfx.exe")
+        Catch
+
+        End Try
+    End Sub
+
+    '--------------------------'
+    'Fin instalador de DotNetFramework'
+    '---------------------------'
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+
+        Try
+
+            ' Each copy has its own Try, so a file that fails to copy is skipped silently and the
+            ' remaining copies still run.
+            Try
+                ' The destination drive comes from un_d, not the combo box. It is "C:" until
+                ' Establecer is pressed; choosing "D:" gives
+                ' "D:\windows\system32\PrKBIOMAXctl.oca".
+                FileCopy(AppPath + "\data\PrKBIOMAXctl.oca", "" + un_d.Text + "\windows\system32\PrKBIOMAXctl.oca")
+
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\PrKBIOMAXctl.ocx", "" + un_d.Text + "\windows\system32\PrKBIOMAXctl.ocx")
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\DaldaTor.dll", "" + un_d.Text + "\windows\system32\DaldaTor.dll")
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\NBioBSP.dll", "" + un_d.Text + "\windows\system32\NBioBSP.dll")
+
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\NBioBSPCOM.dll", "" + un_d.Text + "\windows\system32\NBioBSPCOM.dll")
+
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\PrKBIOMAXnet.dll", "" + un_d.Text + "\windows\system32\PrKBIOMAXnet.dll")
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\NSearch.dll", "" + un_d.Text + "\windows\system32\NSearch.dll")
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\MSADODC.DEP", "" + un_d.Text + "\windows\system32\MSADODC.DEP")
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\msadodc.ocx", "" + un_d.Text + "\windows\system32\msadodc.ocx")
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\adodb.dll", "" + un_d.Text + "\windows\system32\adodb.dll")
+            Catch
+            End Try
+            Try
+                FileCopy(AppPath + "\data\MySql.Data.dll", "" + un_d.Text + "\windows\system32\MySql.Data.dll")
+
+            Catch
+            End Try
+            ' Registration comes after the copies because regsvr32 is pointed at the system32
+            ' copies. Only these four files are registered. Quotes are stripped from the drive
+            ' text so the quoted path stays one argument.
+            Try
+                ' Shell does not wait by default, so the four regsvr32 runs may overlap.
+                Shell("regsvr32 """ + un_d.Text.Replace("""", "") + "\windows\system32\msadodc.ocx""")
+            Catch
+
+            End Try
+            Try
+                Shell("regsvr32 """ + un_d.Text.Replace("""", "") + "\windows\system32\PrKBIOMAXctl.ocx""")
+            Catch
+
+            End Try
+            Try
+                Shell("regsvr32 """ + un_d.Text.Replace("""", "") + "\windows\system32\DaldaTor.dll""")
+            Catch
+            End Try
+            Try
+                Shell("regsvr32 """ + un_d.Text.Replace("""", "") + "\windows\system32\NBioBSPCOM.dll""")
+            Catch
+            End Try
+        Catch ex As Exception
+            ' Handle Errors
+            MsgBox(ex.ToString)
+
+            MsgBox("Error Copiando drivers. " _
+            & vbCrLf & _
+            vbCrLf & _
+            "Si usted esta usando WINDOWS VISTA por favor deshabilite el control de cuentas por windows mientras realiza la instalacion." _
+            & vbCrLf & _
+            vbCrLf & _
+            "Vaya a 'Panel de Control' -> 'Cuentas de Usuario' -> 'Desactivar el Control de Cuentas de Usuario.'" _
+            & vbCrLf & _
+            vbCrLf & _
+            "Reinicie y prosiga con la instalacion.")
+
+        End Try
+
+
+    End Sub
+
+   
+    
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Try
+            ' Button7 is disabled in the designer, like Button6. The .msi opens through its file
+            ' association.
+            System.Diagnostics.Process.Start(AppPath + "\data\mysql-connector-odbc-3.51.26-win32.msi")
+        Catch
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' End stops the process at once, without the usual form closing events.
+    ''' </summary>
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        End
+    End Sub
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        ' The combo box text is copied as typed, so any value becomes the drive prefix for the
+        ' driver copies.
+        un_d.Text = ComboBox1.Text.ToString
+
+    End Sub
+
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        Try
+            System.Diagnostics.Process.Start(AppPath + "\SLK\Install\setup.exe")
+        Catch
+
+        End Try
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        Try
+            System.Diagnostics.Process.Start(AppPath + "\data\Kversion\setup.exe")
+        Catch
+
+        End Try
+    End Sub
+
+End Class
