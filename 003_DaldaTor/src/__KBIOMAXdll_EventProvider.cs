@@ -129,7 +129,7 @@ namespace DaldaTor {
                                 // Drops this wrapper's reference to the connection point. The
                                 // field is nulled next, so the next add goes through Init and
                                 // looks the connection point up again.
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 // The list is cleared together with the connection point. A later
@@ -179,7 +179,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -225,7 +225,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -271,7 +271,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -317,7 +317,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -363,7 +363,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -409,7 +409,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -455,7 +455,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -501,7 +501,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -547,7 +547,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -593,7 +593,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -638,7 +638,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -684,7 +684,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -730,7 +730,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -776,7 +776,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -822,7 +822,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -868,7 +868,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -914,7 +914,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -959,7 +959,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1005,7 +1005,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1051,7 +1051,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1097,7 +1097,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1143,7 +1143,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1189,7 +1189,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1235,7 +1235,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1281,7 +1281,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1327,7 +1327,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1372,7 +1372,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1417,7 +1417,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1463,7 +1463,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1509,7 +1509,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1554,7 +1554,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1600,7 +1600,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1646,7 +1646,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1692,7 +1692,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1737,7 +1737,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1783,7 +1783,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1828,7 +1828,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1873,7 +1873,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1919,7 +1919,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -1965,7 +1965,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2011,7 +2011,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2056,7 +2056,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2101,7 +2101,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2147,7 +2147,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2193,7 +2193,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2239,7 +2239,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2285,7 +2285,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2330,7 +2330,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2376,7 +2376,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2422,7 +2422,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2468,7 +2468,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2514,7 +2514,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2560,7 +2560,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2606,7 +2606,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2651,7 +2651,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2696,7 +2696,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2742,7 +2742,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2787,7 +2787,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2832,7 +2832,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
@@ -2878,7 +2878,7 @@ namespace DaldaTor {
                             m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 
                             if (count == 1) {
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                                if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 
                                 m_ConnectionPoint = null;
                                 m_aEventSinkHelpers = null;
