@@ -14,7 +14,7 @@ Partial Public Class form1
     Private pass_usu_depass As String
     Private tvalor As String
 
-    Private Sub KBIOMAXctl1_OnKey(ByRef Key As String)
+    Private Sub KBIOMAXctl1_OnKey(ByRef Key As String) Handles KBIOMAXctl1.OnKey
         Dim ChildErr As Byte
         ' The menu state is the path of choices made so far, such as "0,2,2,1". Each key is
         ' handled only by the branch for the current state, and a key with no Case there is
@@ -216,7 +216,7 @@ Partial Public Class form1
     Private Sub CopiaDeSeguridadDeLaBaseDeDatosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         copia.ShowDialog()
     End Sub
-    Private Sub KBIOMAXctl1_OnTrack(ByRef Track As String)
+    Private Sub KBIOMAXctl1_OnTrack(ByRef Track As String) Handles KBIOMAXctl1.OnTrack
         Dim Len_Track As Integer
         Dim CardId As String
         Len_Track = Len(Track)
@@ -317,10 +317,10 @@ Partial Public Class form1
     End Sub
     Private Sub kbio2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kbio2.TextChanged
     End Sub
-    Private Sub KBIOMAXctl2_AnsInputFP(ByRef Ins As String, ByRef Data As String)
+    Private Sub KBIOMAXctl2_AnsInputFP(ByRef Ins As String, ByRef Data As String) Handles KBIOMAXctl2.AnsInputFP
         TrataFP2(Ins, Data)
     End Sub
-    Private Sub KBIOMAXctl2_AnsInputUART(ByRef NumUART As Byte, ByRef Ins As String, ByRef Data As String)
+    Private Sub KBIOMAXctl2_AnsInputUART(ByRef NumUART As Byte, ByRef Ins As String, ByRef Data As String) Handles KBIOMAXctl2.AnsInputUART
         TrataFP2(Ins, Data)
     End Sub
     Private Function CodeSearch2(ByVal xSearch As String, ByVal nombre As String) As Boolean
@@ -345,8 +345,8 @@ Partial Public Class form1
         dbCon3.Open()
         Dim SearchCmd2 As New MySql.Data.MySqlClient.MySqlCommand
         SearchCmd2.Connection = dbCon3
-        SearchCmd2.CommandText = "SELECT * FROM usuarios where tarjeta = @tarjeta"
-        SearchCmd2.Parameters.AddWithValue("@tarjeta", xSearch)
+        SearchCmd2.CommandText = "SELECT * FROM usuarios where id = @id"
+        SearchCmd2.Parameters.AddWithValue("@id", xSearch)
         SearchCmd2.CommandType = CommandType.Text
         ' A failed query shows a message and returns False without reading any rows.
         Try
@@ -356,7 +356,7 @@ Partial Public Class form1
             Exit Function
 
         End Try
-        ' Every path inside the loop exits the function, so only the first matching card row is
+        ' Every path inside the loop exits the function, so only the first matching user row is
         ' used. When no row matches, the function returns False and only the last close runs.
         While reader.Read
             Try
@@ -374,10 +374,10 @@ Partial Public Class form1
                 dif = dif_minutos(ult_hora2, Now)
             Catch
             End Try
-            ' dif_minutos is matched as text, so only "0,0", "0,1" or "0,2", with or without one
-            ' leading space, count as a repeat. If dif_minutos throws, dif keeps "0,0" and the
-            ' clocking is treated as a repeat.
-            If dif = "0,0" Or dif = " 0,0" Or dif = "0,1" Or dif = "0,2" Or dif = " 0,1" Or dif = " 0,2" Then
+            ' dif_minutos is matched as text: " 0,00" to " 0,02" (hours, then two-digit minutes)
+            ' count as a repeat. If dif_minutos throws, dif keeps "0,0" and the clocking is
+            ' treated as a repeat.
+            If dif = "0,0" Or dif = " 0,00" Or dif = " 0,01" Or dif = " 0,02" Then
                 ResultadoComparaFecha = True
             Else
                 ResultadoComparaFecha = False

@@ -41,6 +41,7 @@ Partial Class form1
     Friend WithEvents Timer9 As System.Windows.Forms.Timer
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents ntarjeta As System.Windows.Forms.TextBox
     Friend WithEvents Timer8 As System.Windows.Forms.Timer

@@ -75,7 +75,7 @@ Partial Public Class form1
         x = Nothing
     End Sub
 
-    Private Sub ListadoDeFichajesEmparejadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListadoDeFichajesEmparejadosToolStripMenuItem.Click
+    Private Sub ListadoDeFichajesEmparejadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListadoDeFichajesEmparejadosToolStripMenuItem.Click, ListadoDeFichajesEmparejadosToolStripMenuItem1.Click
         llenarusuarios()
         fichemp.ShowDialog()
 
@@ -479,7 +479,7 @@ Partial Public Class form1
         CrearBD.ShowDialog()
     End Sub
 
-    Private Sub EmpleadosTrabajandoActualmenteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmpleadosTrabajandoActualmenteToolStripMenuItem.Click
+    Private Sub EmpleadosTrabajandoActualmenteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmpleadosTrabajandoActualmenteToolStripMenuItem.Click, EmpleadosTrabajandoActualmenteToolStripMenuItem1.Click
         empleadostrabajando()
         empleact.ShowDialog()
     End Sub
@@ -564,7 +564,7 @@ Partial Public Class form1
 
     End Sub
 
-    Private Sub TiposDeIncidenciaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TiposDeIncidenciaToolStripMenuItem.Click
+    Private Sub TiposDeIncidenciaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TiposDeIncidenciaToolStripMenuItem.Click, TiposDeIncidenciasToolStripMenuItem.Click
         SHOWDATAinci()
         tipoinici.ShowDialog()
     End Sub

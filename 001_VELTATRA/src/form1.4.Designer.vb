@@ -66,4 +66,6 @@ Partial Class form1
     Friend WithEvents AsociarABaseDeDatosNETToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ActualizarBaseDatosDeHuellasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TipoConexionEspecialToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CrearBaseDeDatosLocalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -11,11 +11,11 @@ Partial Public Class form1
     Public nom_usu_term2 As String
     Public id_usu_term2 As String
     Dim n As Integer
-    Public pass_local As String
 
     Friend WithEvents ml As System.Windows.Forms.Label
     Friend WithEvents pass_usu As System.Windows.Forms.TextBox
     Friend WithEvents ID_USU As System.Windows.Forms.TextBox
+    Friend WithEvents pass_Ad As System.Windows.Forms.TextBox
 
     Public Sub updatehorario(ByVal id As Integer)
         Dim ll As Integer = Nothing
@@ -92,7 +92,7 @@ Partial Public Class form1
         Catch ex As Exception
         End Try
     End Sub
-    Sub Conexion()
+    Function Conexion() As Boolean
         Dim blconex As Boolean = True
         serv_local = My.Settings.serv_local
         pass_local = My.Settings.pass_local
@@ -134,7 +134,8 @@ Partial Public Class form1
             CrearBD.ShowDialog()
             blconex = False
         End Try
-    End Sub
+        Return blconex
+    End Function
     Function Descargar_Archivo(ByVal Url As String, ByVal Path_Destino As String) As Boolean
         '-- Esta función descarga un archivo indicado y lo coloca en el destino seleccionado.
         '-- La función devuelve un tipo booleano, con valor TRUE si se consiguió descargar y
@@ -176,7 +177,7 @@ Partial Public Class form1
         If filename <> "" Then
 
             If NSDK_LoadDB(filename) = 0 Then
-
+                bd_huellas = filename
             End If
 
         Else
@@ -188,7 +189,7 @@ Partial Public Class form1
         ActInfoDB()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim sUserFIR As String
         Dim sUserID As String
         textcompro.Text = ""
@@ -385,7 +386,7 @@ Partial Public Class form1
             Exit Function
         End If
         UserIdentifytarjeta2 = iduser
-        CodeSearch2(id_usu_term2, nom_usu_term2)
+        CodeSearch2(iduser, nom_usu_term2)
     End Function
     Function UserIdentifymanual(ByVal sUserFIR As String) As String
         If Not dbCon Is Nothing Then : dbCon.Close() : End If

@@ -76,7 +76,7 @@ Partial Public Class form1
             Catch
             End Try
 
-            If uDiffMin = "0,0" Or uDiffMin = " 0,0" Or uDiffMin = "0,1" Or uDiffMin = "0,2" Or uDiffMin = " 0,1" Or uDiffMin = " 0,2" Then
+            If uDiffMin = "0,0" Or uDiffMin = " 0,00" Or uDiffMin = " 0,01" Or uDiffMin = " 0,02" Then
                 fichaseg = True
             Else
                 fichaseg = False
@@ -130,7 +130,7 @@ Partial Public Class form1
 pe:
     End Function
 
-    Private Sub AltaDeUsuarioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AltaDeUsuarioToolStripMenuItem.Click
+    Private Sub AltaDeUsuarioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AltaDeUsuarioToolStripMenuItem.Click, AltaUsuariosToolStripMenuItem.Click
         altausuario.faltaalta.Text = Format(Now.Date, "yyyy-MM-dd")
         llenardepartamentos()
         llenarseccionesalta()
@@ -487,7 +487,7 @@ pe:
 
     End Sub
 
-    Private Sub DepartametosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepartametosToolStripMenuItem.Click
+    Private Sub DepartametosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepartametosToolStripMenuItem.Click, DepartamentoToolStripMenuItem.Click
         SHOWDATA2()
         showgrid2()
         ultid2()

@@ -124,17 +124,13 @@ Partial Public Class form1
         secciones.codseccion.Text = nid + 1
     End Sub
 
-    Private Function NombreTabla(ByVal prefijo As String) As String
-        Return "`" & (prefijo & server.Text).Replace("`", "``") & "`"
-    End Function
-
-    Private Sub SeccionesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeccionesToolStripMenuItem.Click
+    Private Sub SeccionesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeccionesToolStripMenuItem.Click, SeccionesToolStripMenuItem1.Click
         llenardepartamentos()
         ultid3()
         secciones.ShowDialog()
     End Sub
 
-    Private Sub ComprobacionDeHuellasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComprobacionDeHuellasToolStripMenuItem.Click
+    Private Sub ComprobacionDeHuellasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComprobacionDeHuellasToolStripMenuItem.Click, ComprobacionDeHuellasToolStripMenuItem1.Click
         textcompro.Text = ""
         tipo = "Comprobacion"
         Dim currenttemplate As String

@@ -25,7 +25,6 @@ Partial Public Class form1
     Public tiempo_fichaje_term2 As String
     Dim estadoinc2 As String
     Dim Estado2 As String
-    Dim tipo2 As String
 
 
     ''' <summary>

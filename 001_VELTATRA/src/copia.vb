@@ -1,0 +1,3 @@
+Public Class copia
+
+End Class

@@ -1,0 +1,3 @@
+Public Class dat
+
+End Class

@@ -1,0 +1,3 @@
+Public Class empleact
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmdistri
+
+End Class

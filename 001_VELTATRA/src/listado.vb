@@ -1,0 +1,3 @@
+Public Class listado
+
+End Class
