@@ -16,6 +16,9 @@ Public Class inicio
     Private Sub inicio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Four steps of 25 fill the bar exactly.
         ProgressBar1.Maximum = 100
+        ' Shows the registration, machine number and serial while the splash counts up.
+        form1.comprobar_licencia()
+        Timer1.Enabled = True
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
