@@ -23,7 +23,7 @@ Public Class inicio
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The fifth tick, about five seconds at the 1000 ms interval, opens the main window.
-        If T = 5 Then
+        If T = 4 Then
             form1.Show()
             Me.Hide()
             ' Stops further ticks from showing form1 again.
