@@ -150,6 +150,6 @@ Friend Module Programa
     ''' <summary>
     ''' The file the stand-in fingerprint reader reads the finger from.
     ''' </summary>
-    Public ReadOnly Dedo As String = IO.Path.Combine(IO.Path.GetTempPath(), "veltevik-dedo.txt")
+    Public ReadOnly Dedo As String = IO.Path.Combine(IO.Path.GetTempPath(), "veltevik-dedo-" & Process.GetCurrentProcess().Id & ".txt")
 
 End Module
