@@ -193,6 +193,7 @@ Partial Public Class form1
         Dim sUserFIR As String
         Dim sUserID As String
         textcompro.Text = ""
+        tipo = "Fichaje"
         sUserFIR = NDSK_GetHuella()
         sUserID = UserIdentify(sUserFIR)
     End Sub
@@ -236,6 +237,7 @@ Partial Public Class form1
             id_usu_term1 = "----"
             textcompro2.Text = "Desconocido"
             nom_usu_term1 = "Desconocido"
+            GroupBox1.Visible = True
             ShowNoUser()
             Exit Function
         End If
