@@ -17,7 +17,7 @@ Partial Public Class form1
     Private Sub form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         versionVELTEVIK = My.Application.Info.Version.ToString
         ver.Text = versionVELTEVIK
-        inicio.version.Text = versionVELTEVIK
+        mejoras.Visible = CheckBox1.Checked
         ' The licence is checked before anything else starts.
         If Not comprobar_licencia() Then
             MsgBox("El periodo de prueba ha finalizado y el equipo esta BLOQUEADO." & vbNewLine & "Registre VELTEVIK para seguir usandolo.", MsgBoxStyle.Critical, "I.A.D.")
@@ -66,7 +66,8 @@ Partial Public Class form1
             My.Settings.Save()
             comprobar_prueba()
         End If
-        Return Now.Date <= regipru2.AddDays(dias_prueba)
+        ' A trial that starts after today is not a trial.
+        Return regipru2 <= Now.Date AndAlso Now.Date <= regipru2.AddDays(dias_prueba)
     End Function
 
     Private Sub form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -77,7 +78,7 @@ Partial Public Class form1
     ''' Turns the disk model into the machine number: the character codes of the model, one after
     ''' another.
     ''' </summary>
-    Private Sub PasaANumerosH(ByVal modelo As String)
+    Friend Sub PasaANumerosH(ByVal modelo As String)
         Dim numero As String = ""
         For i As Integer = 1 To Len(modelo)
             numero = numero & Asc(Mid(modelo, i, 1))

@@ -16,6 +16,7 @@ Public Class inicio
     Private Sub inicio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Four steps of 25 fill the bar exactly.
         ProgressBar1.Maximum = 100
+        version.Text = My.Application.Info.Version.ToString
         ' Shows the registration, machine number and serial while the splash counts up.
         form1.comprobar_licencia()
         Timer1.Enabled = True
