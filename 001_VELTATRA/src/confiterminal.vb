@@ -7,10 +7,10 @@ Imports MySql.Data.MySqlClient
 Public Class confiterminal
 
     ''' <summary>
-    ''' Hide keeps this instance and its field values for the next time it is shown.
+    ''' Closing a dialog only hides it: this instance keeps its values for the next time it is shown.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Me.Hide()
+        Me.Close()
 
     End Sub
 

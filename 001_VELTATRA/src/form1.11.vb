@@ -219,9 +219,16 @@ Partial Public Class form1
         Timer6.Enabled = False
     End Sub
 
+    ''' <summary>
+    ''' Shows the user and the clocking's result, or an incidence's start or end. While an open
+    ''' incidence waits for its confirmation ("0,0,2,1") its question stays on the display.
+    ''' </summary>
     Public Sub ShowWelcome(ByVal nombre As String)
+        If num_menu_term_1 = "0,0,2,1" Then Exit Sub
+        Dim resultado As String = tiempo_fichaje_term1
+        If num_menu_term_1 = "0,0,2,1,1" Then resultado = "Incidencia " & estinciden_term1
         KBIOMAXctl1.ActivateDigitalOutput(&H3, &H2)
-        KBIOMAXctl1.WriteDisplay(StringLen20(nombre) & StringLen20(tiempo_fichaje_term1))
+        KBIOMAXctl1.WriteDisplay(StringLen20(nombre) & StringLen20(resultado))
         Timer2.Enabled = True
     End Sub
 
@@ -314,13 +321,13 @@ Partial Public Class form1
     End Sub
 
     ''' <summary>
-    ''' Sends a typed message to terminal 1's display, as two lines of 20 characters.
+    ''' Sends a typed message to terminal 1's display, as two lines of 20 characters; it stays there
+    ''' until the terminal is used.
     ''' </summary>
     Private Sub EnviarMensajeAlTerminalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnviarMensajeAlTerminalToolStripMenuItem.Click
         Dim mensaje As String = InputBox("Mensaje para el terminal (40 caracteres)", "Enviar Mensaje al Terminal")
         If mensaje <> "" Then
             KBIOMAXctl1.WriteDisplay(StringLen20(mensaje) & StringLen20(Mid(mensaje, 21)))
-            Timer2.Enabled = True
         End If
     End Sub
 

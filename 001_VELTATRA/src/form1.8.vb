@@ -251,7 +251,7 @@ Partial Public Class form1
 
             myReader.Close()
             myReader = Nothing
-            fecha = Format(Now.Date, "dd/MM/yyyy")
+            fecha = Now.Date
             ' With FirstDayOfWeek.System, the number given to each weekday depends on the
             ' machine's first-day-of-week setting. Case 1 reads the l-prefixed columns; on a
             ' machine whose week starts on Monday, Monday is 1.

@@ -1,9 +1,9 @@
 Public Class sirenas
 
     ''' <summary>
-    ''' Hide keeps the siren times in this instance, where Timer4 reads them.
+    ''' Closing the dialog only hides it, so the siren times stay in this instance, where Timer4 reads them.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -36,6 +36,12 @@ Friend Module Programa
                 Dim hilo As New Thread(Sub()
                                            ui = New Form
                                            Dim h As IntPtr = ui.Handle
+                                           ' Mono posts every WindowsFormsSynchronizationContext.Post (the terminals'
+                                           ' events) through one control made on the thread of the process's first
+                                           ' control; a test that made a form on its own thread first would keep
+                                           ' them from this thread.
+                                           Dim marshal As Reflection.FieldInfo = GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+                                           If marshal IsNot Nothing Then marshal.SetValue(Nothing, ui)
                                            Dim cierre As New System.Windows.Forms.Timer With {.Interval = 100}
                                            AddHandler cierre.Tick, AddressOf CerrarDialogos
                                            cierre.Start()
