@@ -8,6 +8,6 @@ Public Class empresa
         form1.dbCon.Open()
         form1.update_empresa(nempresa.Text, nif.Text, direccion.Text, telefono.Text)
         form1.dbCon.Close()
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

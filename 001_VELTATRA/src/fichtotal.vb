@@ -140,7 +140,7 @@ Public Class fichtotal
         Dim bodyp As New Font("Arial", 8, FontStyle.Bold)
         Dim thankU As Font
         Dim FiledeImagen As System.Drawing.Image
-        FiledeImagen = Drawing.Image.FromFile(Application.StartupPath + "\Resources\logotipo2.jpg")
+        FiledeImagen = Drawing.Image.FromFile(IO.Path.Combine(Application.StartupPath, "Resources", "logotipo2.jpg"))
 
         Pos1.X = 15
         Pos1.Y = 15

@@ -232,7 +232,7 @@ Partial Public Class form1
                     Registro.Close()
                     Registro = Nothing
 
-                    date_d = Format(Now.Date, "dd/MM/yyyy")
+                    date_d = Now.Date
                     ' Weekday counts from the system's first day of the week, so the column set
                     ' chosen depends on the machine's regional setting. 1 selects the l* columns
                     ' and 7 the d* columns.

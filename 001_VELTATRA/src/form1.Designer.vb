@@ -315,7 +315,6 @@ Partial Class form1
         Me.PartesDeTrabajoToolStripMenuItem.Name = "PartesDeTrabajoToolStripMenuItem"
         Me.PartesDeTrabajoToolStripMenuItem.Size = New System.Drawing.Size(105, 20)
         Me.PartesDeTrabajoToolStripMenuItem.Text = "Partes de Trabajo"
-        Me.PartesDeTrabajoToolStripMenuItem.Visible = False
         '
         'CrearNuevoParteDeTrabajoToolStripMenuItem
         '
@@ -443,14 +442,12 @@ Partial Class form1
         Me.ImpresoraDePartesToolStripMenuItem.Name = "ImpresoraDePartesToolStripMenuItem"
         Me.ImpresoraDePartesToolStripMenuItem.Size = New System.Drawing.Size(226, 22)
         Me.ImpresoraDePartesToolStripMenuItem.Text = "Impresora de Partes"
-        Me.ImpresoraDePartesToolStripMenuItem.Visible = False
         '
         'EmpresaToolStripMenuItem
         '
         Me.EmpresaToolStripMenuItem.Name = "EmpresaToolStripMenuItem"
         Me.EmpresaToolStripMenuItem.Size = New System.Drawing.Size(226, 22)
         Me.EmpresaToolStripMenuItem.Text = "Empresa"
-        Me.EmpresaToolStripMenuItem.Visible = False
         '
         'ToolStripMenuItem1
         '

@@ -8,6 +8,6 @@ Public Class listinci
         form1.inci_term1 = Split(incidencia.Text, " ")(0)
         form1.num_menu_term_1 = "0,0,2"
         form1.FicharToolStripMenuItem.PerformClick()
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

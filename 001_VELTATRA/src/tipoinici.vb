@@ -16,6 +16,6 @@ Public Class tipoinici
             cmd.ExecuteNonQuery()
         Next
         form1.dbCon.Close()
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class
