@@ -161,7 +161,6 @@ Partial Public Class form1
                         ' back to the root, and Timer2 resets the display.
                         If pass_usu_depass = pass_usu_term1 Then
                             num_menu_term_1 = "0,2,2,2,si"
-                            tipo = "Fichaje"
                             CodeSearch(id_usu_term1, nom_usu_term1)
                             ShowWelcome(nom_usu_term1)
                         Else
@@ -229,7 +228,6 @@ Partial Public Class form1
         If num_menu_term_1 <> "0,0,2" Then
             num_menu_term_1 = "0,2,1"
         End If
-        tipo = "Fichaje"
         UserIdentifytarjeta(CardId)
     End Sub
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click

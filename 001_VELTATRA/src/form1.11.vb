@@ -255,7 +255,6 @@ Partial Public Class form1
     ''' Identifies the finger placed for terminal 1 as a clocking.
     ''' </summary>
     Private Sub cmdUserIdentifyBioMax2_Click()
-        tipo = "Fichaje"
         UserIdentify(NDSK_GetHuella())
     End Sub
 

@@ -193,7 +193,6 @@ Partial Public Class form1
         Dim sUserFIR As String
         Dim sUserID As String
         textcompro.Text = ""
-        tipo = "Fichaje"
         sUserFIR = NDSK_GetHuella()
         sUserID = UserIdentify(sUserFIR)
     End Sub

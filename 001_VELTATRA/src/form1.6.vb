@@ -137,6 +137,8 @@ Partial Public Class form1
         Dim usuario As String
         currenttemplate = NSDK.NDSK_GetHuella()
         usuario = UserIdentify(currenttemplate)
+        ' The check is done; the next identification clocks again.
+        tipo = "Fichaje"
     End Sub
 
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -68,8 +68,9 @@ Partial Public Class form1
                         Return
                     End Try
                     ' Each row overwrites the three fields, so the values kept come from the last
-                    ' row the server returns for this user. A row whose field fails to convert
-                    ' keeps whatever was assigned before the failure.
+                    ' row the server returns for this user; a user without rows has none open. A
+                    ' row whose field fails to convert keeps whatever was assigned before the failure.
+                    estadoinc = ""
                     While Registro11.Read()
                         Try
                             idi_ult_inci_term1 = Registro11("id")

@@ -95,7 +95,8 @@ Partial Public Class form1
             End Try
 
             ' Every row overwrites the three fields, so the values kept are those of the final row
-            ' the reader returns.
+            ' the reader returns; a user without rows has none open.
+            estadoinc2 = ""
             Do While myReaderlast.Read()
                 Try
                     idi_ult_inci_term2 = myReaderlast("id")

@@ -429,7 +429,6 @@ Partial Class form1
         Me.SirenaToolStripMenuItem.Name = "SirenaToolStripMenuItem"
         Me.SirenaToolStripMenuItem.Size = New System.Drawing.Size(226, 22)
         Me.SirenaToolStripMenuItem.Text = "Sirena"
-        Me.SirenaToolStripMenuItem.Visible = False
         '
         'FichajeManualToolStripMenuItem
         '
