@@ -475,7 +475,17 @@ Partial Public Class form1
 
     End Sub
 
-    Private Sub CrearBaseDeDatosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrearBaseDeDatosToolStripMenuItem.Click
+    Private Sub CrearBaseDeDatosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrearBaseDeDatosToolStripMenuItem.Click, ToolStripMenuItem3.Click
+        CrearBD.ShowDialog()
+    End Sub
+
+    Private Sub CrearBaseDeDatosLocalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrearBaseDeDatosLocalToolStripMenuItem.Click
+        Crear_BD_local.ShowDialog()
+    End Sub
+
+    ' Solo Memorizar Password: CrearBD saves only the especial connection's server and password.
+    Private Sub TipoConexionEspecialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoConexionEspecialToolStripMenuItem.Click
+        CrearBD.CheckBox1.Checked = True
         CrearBD.ShowDialog()
     End Sub
 

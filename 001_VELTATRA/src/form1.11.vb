@@ -199,6 +199,19 @@ Partial Public Class form1
         End If
     End Sub
 
+    Private Sub ActualizarBaseDatosDeHuellasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActualizarBaseDatosDeHuellasToolStripMenuItem.Click
+        cmdLoadDB_Click()
+    End Sub
+
+    ''' <summary>
+    ''' Opens registro filled as at the trial's end, so the request can be sent before it ends.
+    ''' </summary>
+    Private Sub RegistrarVELTEVIKToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegistrarVELTEVIKToolStripMenuItem.Click, RegistrarVELTEVIKRetailToolStripMenuItem.Click
+        ObtenerSerie()
+        registro.nserie.Text = My.Settings.n_serie
+        registro.ShowDialog()
+    End Sub
+
 #Region "Terminales"
 
     ''' <summary>

@@ -234,10 +234,8 @@ Partial Public Class form1
                     Registro = Nothing
 
                     date_d = Now.Date
-                    ' Weekday counts from the system's first day of the week, so the column set
-                    ' chosen depends on the machine's regional setting. 1 selects the l* columns
-                    ' and 7 the d* columns.
-                    dia_num_registro = Weekday(date_d, FirstDayOfWeek.System)
+                    ' Weekday counts from Monday: 1 selects the l* columns and 7 the d* columns.
+                    dia_num_registro = Weekday(date_d, FirstDayOfWeek.Monday)
 
                     Dim comando2 As New MySqlCommand
                     comando2.Connection = dbCon

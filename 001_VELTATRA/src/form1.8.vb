@@ -253,10 +253,8 @@ Partial Public Class form1
             myReader.Close()
             myReader = Nothing
             fecha = Now.Date
-            ' With FirstDayOfWeek.System, the number given to each weekday depends on the
-            ' machine's first-day-of-week setting. Case 1 reads the l-prefixed columns; on a
-            ' machine whose week starts on Monday, Monday is 1.
-            nombre_dia_sem = Weekday(fecha, FirstDayOfWeek.System)
+            ' Weekday counts from Monday: Case 1 reads the l-prefixed columns.
+            nombre_dia_sem = Weekday(fecha, FirstDayOfWeek.Monday)
 
             M2 = New MySqlCommand
             M2.Connection = dbCon

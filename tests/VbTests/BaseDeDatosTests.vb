@@ -30,6 +30,46 @@ Public Class BaseDeDatosTests
              End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Clicks the menu item and, while the window it opens is the dialog, checks it and closes it.
+    ''' </summary>
+    Private Shared Sub AbreConMenu(ByVal menu As ToolStripMenuItem, ByVal f As Form, ByVal comprobar As Action)
+        Dim visto As Boolean
+        F1.BeginInvoke(New MethodInvoker(Sub()
+                                             visto = f.Visible
+                                             comprobar()
+                                             f.Close()
+                                         End Sub))
+        menu.PerformClick()
+        Assert.True(visto, menu.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MenuBaseDeDatosYRegistrar_AbrenSuVentanaOCarganLasHuellas()
+        EnUI(Sub()
+                 With VELTATRA.My.MyProject.Forms
+                     AbreConMenu(F1.CrearBaseDeDatosLocalToolStripMenuItem, .Crear_BD_local, Sub()
+                                                                                             End Sub)
+                     Dim especial As Boolean
+                     AbreConMenu(F1.TipoConexionEspecialToolStripMenuItem, .CrearBD, Sub() especial = .CrearBD.CheckBox1.Checked)
+                     Assert.True(especial)
+                     Dim maquina As String = "", serie As String = ""
+                     AbreConMenu(F1.RegistrarVELTEVIKToolStripMenuItem, .registro, Sub()
+                                                                                      maquina = .registro.nmaquina.Text
+                                                                                      serie = .registro.nserie.Text
+                                                                                  End Sub)
+                     Assert.Equal(.inicio.nmaquina.Text, maquina)
+                     Assert.Equal(Ajustes.n_serie, serie)
+                 End With
+                 Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "huellas-menu-" & Process.GetCurrentProcess().Id)
+                 IO.Directory.CreateDirectory(carpeta)
+                 IO.File.WriteAllText(IO.Path.Combine(carpeta, "VELTEVIKRhubc.fdb"), "1|menu" & vbLf)
+                 Ajustes.ruta_bd_h = carpeta
+                 F1.ActualizarBaseDatosDeHuellasToolStripMenuItem.PerformClick()
+                 Assert.Contains(carpeta, F1.checkbd.Text)
+             End Sub)
+    End Sub
+
     <Fact>
     Public Sub Configuracion_GuardaYRecuperaElValor()
         EnUI(Sub()

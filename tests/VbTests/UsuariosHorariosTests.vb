@@ -184,8 +184,9 @@ Public Class UsuariosHorariosTests
                  Abrir(F1.ListadoDeHorariosToolStripMenuItem1, Forms.listhorarios,
                        Sub(f)
                            f.horario.SelectedIndex = f.horario.Items.IndexOf(hor)
+                           ' Only today's column (Monday is 0) holds entrada; the other days enter an hour earlier.
                            For i As Integer = 0 To 6
-                               f.Controls("hentr1_" & i).Text = Format(entrada, "HH:mm")
+                               f.Controls("hentr1_" & i).Text = Format(If(i = Weekday(Today, FirstDayOfWeek.Monday) - 1, entrada, entrada.AddHours(-1)), "HH:mm")
                                f.Controls("hsal1_" & i).Text = "23:59:59"
                            Next
                            f.Button1.PerformClick()
