@@ -483,10 +483,11 @@ Partial Public Class form1
         Crear_BD_local.ShowDialog()
     End Sub
 
-    ' Solo Memorizar Password: CrearBD saves only the especial connection's server and password.
+    ' Solo Memorizar Password, while this dialog is open: CrearBD saves only the especial connection's server and password.
     Private Sub TipoConexionEspecialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoConexionEspecialToolStripMenuItem.Click
         CrearBD.CheckBox1.Checked = True
         CrearBD.ShowDialog()
+        CrearBD.CheckBox1.Checked = False
     End Sub
 
     Private Sub EmpleadosTrabajandoActualmenteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmpleadosTrabajandoActualmenteToolStripMenuItem.Click, EmpleadosTrabajandoActualmenteToolStripMenuItem1.Click

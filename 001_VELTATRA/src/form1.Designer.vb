@@ -356,7 +356,6 @@ Partial Class form1
         '
         'ToolStripMenuItem3
         '
-        Me.ToolStripMenuItem3.Enabled = False
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
         Me.ToolStripMenuItem3.Size = New System.Drawing.Size(241, 22)
         Me.ToolStripMenuItem3.Text = "Crear Base de Datos"

@@ -53,6 +53,9 @@ Public Class BaseDeDatosTests
                      Dim especial As Boolean
                      AbreConMenu(F1.TipoConexionEspecialToolStripMenuItem, .CrearBD, Sub() especial = .CrearBD.CheckBox1.Checked)
                      Assert.True(especial)
+                     ' Crear Base de Datos, opened next, creates the database again.
+                     AbreConMenu(F1.ToolStripMenuItem3, .CrearBD, Sub() especial = .CrearBD.CheckBox1.Checked)
+                     Assert.False(especial)
                      Dim maquina As String = "", serie As String = ""
                      AbreConMenu(F1.RegistrarVELTEVIKToolStripMenuItem, .registro, Sub()
                                                                                       maquina = .registro.nmaquina.Text
