@@ -30,37 +30,24 @@ Public Class BaseDeDatosTests
              End Sub)
     End Sub
 
-    ''' <summary>
-    ''' Clicks the menu item and, while the window it opens is the dialog, checks it and closes it.
-    ''' </summary>
-    Private Shared Sub AbreConMenu(ByVal menu As ToolStripMenuItem, ByVal f As Form, ByVal comprobar As Action)
-        Dim visto As Boolean
-        F1.BeginInvoke(New MethodInvoker(Sub()
-                                             visto = f.Visible
-                                             comprobar()
-                                             f.Close()
-                                         End Sub))
-        menu.PerformClick()
-        Assert.True(visto, menu.Text)
-    End Sub
-
     <Fact>
     Public Sub MenuBaseDeDatosYRegistrar_AbrenSuVentanaOCarganLasHuellas()
         EnUI(Sub()
                  With VELTATRA.My.MyProject.Forms
-                     AbreConMenu(F1.CrearBaseDeDatosLocalToolStripMenuItem, .Crear_BD_local, Sub()
-                                                                                             End Sub)
-                     Dim especial As Boolean
-                     AbreConMenu(F1.TipoConexionEspecialToolStripMenuItem, .CrearBD, Sub() especial = .CrearBD.CheckBox1.Checked)
+                     Dim visto As Boolean, especial As Boolean, maquina As String = "", serie As String = ""
+                     UsuariosHorariosTests.Abrir(F1.CrearBaseDeDatosLocalToolStripMenuItem, .Crear_BD_local, Sub(f) visto = f.Visible)
+                     Assert.True(visto)
+                     UsuariosHorariosTests.Abrir(F1.TipoConexionEspecialToolStripMenuItem, .CrearBD, Sub(f) especial = f.Visible And f.CheckBox1.Checked)
                      Assert.True(especial)
                      ' Crear Base de Datos, opened next, creates the database again.
-                     AbreConMenu(F1.ToolStripMenuItem3, .CrearBD, Sub() especial = .CrearBD.CheckBox1.Checked)
-                     Assert.False(especial)
-                     Dim maquina As String = "", serie As String = ""
-                     AbreConMenu(F1.RegistrarVELTEVIKToolStripMenuItem, .registro, Sub()
-                                                                                      maquina = .registro.nmaquina.Text
-                                                                                      serie = .registro.nserie.Text
-                                                                                  End Sub)
+                     visto = False
+                     UsuariosHorariosTests.Abrir(F1.ToolStripMenuItem3, .CrearBD, Sub(f) visto = f.Visible And Not f.CheckBox1.Checked)
+                     Assert.True(visto)
+                     UsuariosHorariosTests.Abrir(F1.RegistrarVELTEVIKToolStripMenuItem, .registro,
+                                                 Sub(f)
+                                                     maquina = f.nmaquina.Text
+                                                     serie = f.nserie.Text
+                                                 End Sub)
                      Assert.Equal(.inicio.nmaquina.Text, maquina)
                      Assert.Equal(Ajustes.n_serie, serie)
                  End With

@@ -11,7 +11,7 @@ Public Class UsuariosHorariosTests
     ''' Opens the window from its menu and, while it is shown as the dialog, runs accion (the
     ''' user's clicks) and closes it.
     ''' </summary>
-    Private Shared Sub Abrir(Of T As Form)(ByVal menu As ToolStripMenuItem, ByVal f As T, ByVal accion As Action(Of T))
+    Friend Shared Sub Abrir(Of T As Form)(ByVal menu As ToolStripMenuItem, ByVal f As T, ByVal accion As Action(Of T))
         Dim fallo As Exception = Nothing
         F1.BeginInvoke(New MethodInvoker(Sub()
                                              Try
