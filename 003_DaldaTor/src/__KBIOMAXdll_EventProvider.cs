@@ -19,8 +19,8 @@ namespace DaldaTor {
         /// <summary>
         /// Holds one sink helper per live subscription across all events, in the order they were
         /// added. It is null before the first add and again after the last remove. Init creates it
-        /// together with the connection point, and the remove path clears it together with the
-        /// connection point.
+        /// together with the connection point, and the remove path and Dispose clear it together
+        /// with the connection point.
         /// </summary>
         System.Collections.ArrayList m_aEventSinkHelpers;
 
@@ -2904,10 +2904,20 @@ namespace DaldaTor {
         #region IDisposable Members
 
         /// <summary>
-        /// Only suppresses finalization. Sinks are unadvised, and the connection point is released,
-        /// solely by the remove accessors once the last handler is gone.
+        /// Unadvises every sink still in the list and releases the connection point, as removing
+        /// the last handler does. A later add looks the connection point up again through Init.
         /// </summary>
         public void Dispose() {
+            lock (this) {
+                if (m_ConnectionPoint != null) {
+                    foreach (__KBIOMAXdll_SinkHelper sinkHelper in m_aEventSinkHelpers) {
+                        m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                    }
+                    if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint)) System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                    m_ConnectionPoint = null;
+                    m_aEventSinkHelpers = null;
+                }
+            }
             System.GC.SuppressFinalize(this);
         }
 

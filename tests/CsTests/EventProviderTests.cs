@@ -63,6 +63,22 @@ namespace CsTests
         }
 
         [Fact]
+        public void DisposingUnadvisesEverySinkAndALaterAddLooksUpAgain()
+        {
+            var container = new FakeContainer();
+            var provider = new __KBIOMAXdll_EventProvider(container);
+            provider.OnKey += (ref string key) => { };
+            provider.OnTrack += (ref string track) => { };
+
+            provider.Dispose();
+            Assert.Empty(container.Sinks);
+
+            provider.OnKey += (ref string key) => { };
+            Assert.Equal(2, container.Lookups);
+            Assert.Single(container.Sinks);
+        }
+
+        [Fact]
         public void RemovingAHandlerNeverAddedChangesNothing()
         {
             var container = new FakeContainer();
