@@ -1,10 +1,10 @@
 Public Class Form1
 
     ''' <summary>
-    ''' This is the working directory when the form is created, not necessarily the executable's
-    ''' folder. Every installer, driver and help path below is resolved against it.
+    ''' The executable's folder, whatever the working directory. Every installer, driver and help
+    ''' path below is resolved against it.
     ''' </summary>
-    Public AppPath As String = System.IO.Directory.GetCurrentDirectory()
+    Public AppPath As String = Application.StartupPath
     Dim ruta As String
 
    
@@ -16,11 +16,11 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Process.Start returns without waiting for the installer. If the launch fails, for
-        ' example because the file is missing, the error is swallowed and nothing is shown.
+        ' example because the file is missing, the error is shown to the operator.
         Try
             System.Diagnostics.Process.Start(AppPath + "\data\mysqlserver.exe")
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error al Cargar instalador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -36,8 +36,8 @@ Public Class Form1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             System.Diagnostics.Process.Start(AppPath + "\data\setup.exe")
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error al Cargar instalador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -53,8 +53,8 @@ Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
             System.Diagnostics.Process.Start(AppPath + "\data\MySQLDriverCS.exe")
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error al Cargar instalador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -70,7 +70,7 @@ Public Class Form1
         Try
             Dim RUT As String
             RUT = AppPath + "\Ayuda VELTEVIK Retail.chm"
-            ' Unlike the installer buttons, a failure here is reported to the operator.
+            ' As with the installer buttons, a failure here is reported to the operator.
             Help.ShowHelp(Me, RUT)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error al Cargar ayuda", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -88,8 +88,8 @@ Public Class Form1
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Try
             System.Diagnostics.Process.Start(AppPath + "\data\dotnetfx.exe")
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error al Cargar instalador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -101,8 +101,8 @@ Public Class Form1
 
         Try
 
-            ' Each copy has its own Try, so a file that fails to copy is skipped silently and the
-            ' remaining copies still run.
+            ' Each copy has its own Try, which passes the error on: a file that fails to copy ends
+            ' the copies, skips the registration and shows the guidance below.
             Try
                 ' The destination drive comes from un_d, not the combo box. It is "C:" until
                 ' Establecer is pressed; choosing "D:" gives
@@ -110,49 +110,60 @@ Public Class Form1
                 FileCopy(AppPath + "\data\PrKBIOMAXctl.oca", "" + un_d.Text + "\windows\system32\PrKBIOMAXctl.oca")
 
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\PrKBIOMAXctl.ocx", "" + un_d.Text + "\windows\system32\PrKBIOMAXctl.ocx")
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\DaldaTor.dll", "" + un_d.Text + "\windows\system32\DaldaTor.dll")
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\NBioBSP.dll", "" + un_d.Text + "\windows\system32\NBioBSP.dll")
 
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\NBioBSPCOM.dll", "" + un_d.Text + "\windows\system32\NBioBSPCOM.dll")
 
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\PrKBIOMAXnet.dll", "" + un_d.Text + "\windows\system32\PrKBIOMAXnet.dll")
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\NSearch.dll", "" + un_d.Text + "\windows\system32\NSearch.dll")
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\MSADODC.DEP", "" + un_d.Text + "\windows\system32\MSADODC.DEP")
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\msadodc.ocx", "" + un_d.Text + "\windows\system32\msadodc.ocx")
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\adodb.dll", "" + un_d.Text + "\windows\system32\adodb.dll")
             Catch
+                Throw
             End Try
             Try
                 FileCopy(AppPath + "\data\MySql.Data.dll", "" + un_d.Text + "\windows\system32\MySql.Data.dll")
 
             Catch
+                Throw
             End Try
             ' Registration comes after the copies because regsvr32 is pointed at the system32
             ' copies. Only these four files are registered. Quotes are stripped from the drive
@@ -203,8 +214,8 @@ Public Class Form1
             ' Button7 is disabled in the designer, like Button6. The .msi opens through its file
             ' association.
             System.Diagnostics.Process.Start(AppPath + "\data\mysql-connector-odbc-3.51.26-win32.msi")
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error al Cargar instalador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -225,16 +236,16 @@ Public Class Form1
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Try
             System.Diagnostics.Process.Start(AppPath + "\SLK\Install\setup.exe")
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error al Cargar instalador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Try
             System.Diagnostics.Process.Start(AppPath + "\data\Kversion\setup.exe")
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error al Cargar instalador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
