@@ -39,8 +39,8 @@ Public Class CrearBD
             Cmd = New MySqlCommand("CREATE DATABASE `velnenix_VELTEVIK_Retail_NET`;", conexion)
             Try
                 Cmd.ExecuteNonQuery()
-            Catch
-                MsgBox("Error de Conexion.")
+            Catch ex As Exception
+                MsgBox("Error de Conexion." & vbNewLine & ex.Message)
                 conexion.Close()
                 Return False
             End Try
@@ -72,20 +72,29 @@ Public Class CrearBD
                 "empresa (`ID` int(11) NOT NULL AUTO_INCREMENT, `empresa` varchar(100) NOT NULL DEFAULT '', `nif` varchar(20) NOT NULL DEFAULT '', " & _
                 "`direccion` varchar(100) NOT NULL DEFAULT '', `telefono` varchar(20) NOT NULL DEFAULT '', PRIMARY KEY (`ID`))"}
 
-            For Each tabla As String In tablas
-                Cmd = New MySqlCommand("CREATE TABLE `velnenix_VELTEVIK_Retail_NET`." & tabla & " ENGINE=InnoDB;", conexion)
-                Cmd.ExecuteNonQuery()
-                PB.Value = PB.Value + 8
-            Next
+            ' A failing step drops the database this run created, so running again starts afresh.
+            Try
+                For Each tabla As String In tablas
+                    Cmd = New MySqlCommand("CREATE TABLE `velnenix_VELTEVIK_Retail_NET`." & tabla & " ENGINE=InnoDB;", conexion)
+                    Cmd.ExecuteNonQuery()
+                    PB.Value = PB.Value + 8
+                Next
 
-            ' The nine incidence types that tipoinici shows and the company row ID 1 that
-            ' update_empresa changes.
-            For x As Integer = 1 To 9
-                Cmd = New MySqlCommand("INSERT INTO velnenix_VELTEVIK_Retail_NET.tipos_incidencia(descripcion) values('')", conexion)
+                ' The nine incidence types that tipoinici shows and the company row ID 1 that
+                ' update_empresa changes.
+                For x As Integer = 1 To 9
+                    Cmd = New MySqlCommand("INSERT INTO velnenix_VELTEVIK_Retail_NET.tipos_incidencia(descripcion) values('')", conexion)
+                    Cmd.ExecuteNonQuery()
+                Next
+                Cmd = New MySqlCommand("INSERT INTO velnenix_VELTEVIK_Retail_NET.empresa(ID) values(1)", conexion)
                 Cmd.ExecuteNonQuery()
-            Next
-            Cmd = New MySqlCommand("INSERT INTO velnenix_VELTEVIK_Retail_NET.empresa(ID) values(1)", conexion)
-            Cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Cmd = New MySqlCommand("DROP DATABASE `velnenix_VELTEVIK_Retail_NET`;", conexion)
+                Cmd.ExecuteNonQuery()
+                conexion.Close()
+                Return False
+            End Try
             conexion.Close()
             PB.Value = 100
         End If

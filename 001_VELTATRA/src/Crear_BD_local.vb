@@ -54,10 +54,11 @@ Public Class Crear_BD_local
             Try
 
                 ' This also fails if the schema already exists, so settings are not saved on a
-                ' second run against the same server.
+                ' second run against the same server; the message gives the server's reason.
                 Cmd.ExecuteNonQuery()
-            Catch
-                MsgBox("Error de Conexion.")
+            Catch ex As Exception
+                MsgBox("Error de Conexion." & vbNewLine & ex.Message)
+                conexion.Close()
                 Exit Sub
             End Try
 
@@ -65,10 +66,11 @@ Public Class Crear_BD_local
 
 
             'Creando Tablas
+            Try
 
             'confiterminales
-            query = "CREATE TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFITERMINALES` (" & _
-                     "  `id` int(11) NULL AUTO_INCREMENT," & _
+            query = "CREATE TABLE `velnenix_VELTEVIK_Retail_NET_local`.`confiterminales` (" & _
+                     "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
                      "  PRIMARY KEY (`id`)" & _
                     ") ENGINE=InnoDB;"
 
@@ -77,11 +79,11 @@ Public Class Crear_BD_local
             Cmd.CommandType = CommandType.Text
             Cmd.Connection = conexion
 
-            ' Only the CREATE DATABASE step is wrapped in Try, so an exception from here on leaves
-            ' the handler before the settings are saved.
+            ' A failing step from here on drops the database this run created, so running again
+            ' starts afresh, and leaves the handler before the settings are saved.
             Cmd.ExecuteNonQuery()
 
-            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFITERMINALES` ADD COLUMN `IP` varchar(40) NULL DEFAULT NULL;"
+            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`confiterminales` ADD COLUMN `IP` varchar(40) NULL DEFAULT NULL;"
 
             Cmd = New MySqlCommand
             Cmd.CommandText = query
@@ -91,7 +93,7 @@ Public Class Crear_BD_local
             Cmd.ExecuteNonQuery()
 
 
-            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFITERMINALES` ADD COLUMN `descripcion` varchar(40) NULL DEFAULT NULL;"
+            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`confiterminales` ADD COLUMN `descripcion` varchar(40) NULL DEFAULT NULL;"
 
             Cmd = New MySqlCommand
             Cmd.CommandText = query
@@ -103,8 +105,8 @@ Public Class Crear_BD_local
             'conf
             PB.Value = 40
 
-            query = "CREATE TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFIGURACION` (" & _
-                     "  `id` int(11) NULL AUTO_INCREMENT," & _
+            query = "CREATE TABLE `velnenix_VELTEVIK_Retail_NET_local`.`configuracion` (" & _
+                     "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
                      "  PRIMARY KEY (`id`)" & _
                     ") ENGINE=InnoDB;"
 
@@ -116,7 +118,7 @@ Public Class Crear_BD_local
             Cmd.ExecuteNonQuery()
 
 
-            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`CONFIGURACION` ADD COLUMN `VALOR` varchar(40) NULL DEFAULT NULL;"
+            query = "ALTER TABLE `velnenix_VELTEVIK_Retail_NET_local`.`configuracion` ADD COLUMN `VALOR` varchar(40) NULL DEFAULT NULL;"
 
             Cmd = New MySqlCommand
             Cmd.CommandText = query
@@ -132,7 +134,7 @@ Public Class Crear_BD_local
                 ' The loop runs for x = 0 to 50, inserting 51 empty rows. In the freshly created
                 ' table AUTO_INCREMENT gives them ids 1 to 51, so id 4 exists for the update
                 ' below.
-                query = "INSERT INTO velnenix_VELTEVIK_Retail_NET_local.CONFIGURACION(VALOR) values( '' )"
+                query = "INSERT INTO velnenix_VELTEVIK_Retail_NET_local.configuracion(VALOR) values( '' )"
 
                 Cmd = New MySqlCommand
                 Cmd.CommandText = query
@@ -151,6 +153,15 @@ Public Class Crear_BD_local
             Cmd.Connection = conexion
 
             Cmd.ExecuteNonQuery()
+
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Cmd = New MySqlCommand("DROP DATABASE `velnenix_VELTEVIK_Retail_NET_local`;", conexion)
+                Cmd.ExecuteNonQuery()
+                conexion.Close()
+                Exit Sub
+            End Try
+            conexion.Close()
 
         End If
 

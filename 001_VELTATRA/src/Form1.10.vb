@@ -46,7 +46,7 @@ Partial Public Class form1
                 Select Case Key
                     Case "C"
                         ChildErr = KBIOMAXctl1.WriteDisplay(StringLen20(">1.- Incidencia") & StringLen20("2.- Fichaje"))
-                        num_menu_term_1 = "0"
+                        num_menu_term_1 = "0,0"
                     Case "D"
                         ChildErr = KBIOMAXctl1.WriteDisplay(StringLen20(">2.- Fichaje") & StringLen20("3.- Salir"))
                         num_menu_term_1 = "0,2"

@@ -57,11 +57,10 @@ Partial Public Class form1
         editar.Parameters.AddWithValue("@telefono", x.telefono.Text)
         editar.Parameters.AddWithValue("@cargo", x.CARGO.Text)
         editar.Parameters.AddWithValue("@infoextra", x.INFOEXTRA.Text)
-        ' The combo index is stored rather than the item text, so the item order must match the
-        ' stored codes.
-        editar.Parameters.AddWithValue("@departamento", CStr(x.departamento.SelectedIndex))
+        ' The department's id is kept in form1 by list position; the schedule list shows the ids.
+        editar.Parameters.AddWithValue("@departamento", CStr(IdDepartamento(x.departamento.SelectedIndex)))
         editar.Parameters.AddWithValue("@seccion", If(seccio, ""))
-        editar.Parameters.AddWithValue("@horario", CStr(x.horario.SelectedIndex))
+        editar.Parameters.AddWithValue("@horario", If(x.horario.SelectedIndex > 0, CStr(x.horario.SelectedItem), "0"))
         editar.Parameters.AddWithValue("@activo", CStr(i))
         editar.Parameters.AddWithValue("@id", x.cod.Text)
         ' 1 is CommandType.Text.
@@ -147,7 +146,7 @@ Partial Public Class form1
 
         'tabla temporal 
         String1 = "CREATE TABLE `" & tablenew & "` (" & _
-             "  `id` int(11) NULL AUTO_INCREMENT," & _
+             "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
              "  PRIMARY KEY (`id`)" & _
              ") ENGINE=InnoDB;"
 
@@ -239,15 +238,17 @@ Partial Public Class form1
             identificador = dr.Item("usuaRIO")
             EOS = dr.Item("ES")
             fecha = dr.Item("fecha")
-            ' If the column is null or cannot convert, the catch leaves the previous row's value
-            ' in place. These locals hide the form fields of the same name.
+            ' If the column is null or cannot convert, the row counts as no time. These locals
+            ' hide the form fields of the same name.
             Try
                 retraso = dr.Item("retraso")
             Catch
+                retraso = "00:00"
             End Try
             Try
                 anticipo = dr.Item("anticipo")
             Catch
+                anticipo = "00:00"
             End Try
 
             If EOS = "Entrada" Then
@@ -300,8 +301,8 @@ Partial Public Class form1
                 dbCon2.Open()
                 mycmd2 = New MySqlCommand
                 mycmd2.CommandText = "INSERT INTO " & tablenew & " (codusuario,usuario,fecha,entrada,salida, horas_trabajadas) values(@codusuario,@usuario,@fecha,@entrada,@salida, @horas)"
-                ' This stores the list index, not the user code taken from the item text.
-                mycmd2.Parameters.AddWithValue("@codusuario", CStr(x.usuariosempa.SelectedIndex))
+                ' The user code taken from the item text, as in the query above.
+                mycmd2.Parameters.AddWithValue("@codusuario", If(codigo, ""))
                 mycmd2.Parameters.AddWithValue("@usuario", identificador)
                 mycmd2.Parameters.AddWithValue("@fecha", fecha)
                 ' CStr on a Date uses the current culture's format, so the stored text depends on
@@ -321,6 +322,7 @@ Partial Public Class form1
 
         End While
 
+        dr.Close()
         dr = Nothing
 
         tiempo_Diferencia_day = "0"

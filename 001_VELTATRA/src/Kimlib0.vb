@@ -9,7 +9,7 @@ Module Kimlib0
         Dim tNow As Object = Now
         sTime = sTime & Right("0000" & LTrim(Str(Year(tNow))), 4)
         sTime = sTime & Right("00" & LTrim(Str(Month(tNow))), 2)
-        sTime = sTime & Right("00" & LTrim(Str(Now.Day)), 2)
+        sTime = sTime & Right("00" & LTrim(Str(DateAndTime.Day(tNow))), 2)
         sTime = sTime & Right("00" & LTrim(Str(Hour(tNow))), 2)
         sTime = sTime & Right("00" & LTrim(Str(Minute(tNow))), 2)
         sTime = sTime & Right("00" & LTrim(Str(Second(tNow))), 2)

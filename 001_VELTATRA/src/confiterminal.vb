@@ -48,6 +48,8 @@ Public Class confiterminal
     ''' raises both CellClick and CellContentClick, so edit all four together.
     ''' </summary>
     Private Sub DataGrid2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellClick
+        ' A click on a column header comes with row index -1 and loads nothing.
+        If e.RowIndex < 0 Then Exit Sub
         Dim dat As Object = DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If form1.dbCon_local Is Nothing = False Then
             form1.dbCon_local.Close()
@@ -55,12 +57,11 @@ Public Class confiterminal
 
         ' Closing first lets Open succeed even when another routine left the shared connection
         ' open.
-        form1.dbCon_local.Open()
-
         Try
-
+            form1.dbCon_local.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
+            Exit Sub
         End Try
 
         Dim cmd As New MySqlCommand
@@ -112,9 +113,8 @@ Public Class confiterminal
             Loop
 
 
-        Catch
-
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         ' The shared connection is closed after each load, so the next handler opens it fresh.
         form1.dbCon_local.Close()
@@ -122,17 +122,17 @@ Public Class confiterminal
     End Sub
 
     Private Sub DataGrid2_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim dat As Object = DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If form1.dbCon_local Is Nothing = False Then
             form1.dbCon_local.Close()
         End If
 
-        form1.dbCon_local.Open()
-
         Try
-
+            form1.dbCon_local.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
+            Exit Sub
         End Try
 
         Dim cmd As New MySqlCommand
@@ -179,25 +179,24 @@ Public Class confiterminal
             Loop
 
 
-        Catch
-
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         form1.dbCon_local.Close()
     End Sub
 
     Private Sub DataGrid2_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellContentDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim dat As Object = DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If form1.dbCon_local Is Nothing = False Then
             form1.dbCon_local.Close()
         End If
 
-        form1.dbCon_local.Open()
-
         Try
-
+            form1.dbCon_local.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
+            Exit Sub
         End Try
 
         Dim cmd As New MySqlCommand
@@ -244,25 +243,24 @@ Public Class confiterminal
             Loop
 
 
-        Catch
-
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         form1.dbCon_local.Close()
     End Sub
 
     Private Sub DataGrid2_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim dat As Object = DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If form1.dbCon_local Is Nothing = False Then
             form1.dbCon_local.Close()
         End If
 
-        form1.dbCon_local.Open()
-
         Try
-
+            form1.dbCon_local.Open()
         Catch myerror As MySqlException
             MsgBox(myerror.Message.ToString)
+            Exit Sub
         End Try
 
         Dim cmd As New MySqlCommand
@@ -309,9 +307,8 @@ Public Class confiterminal
             Loop
 
 
-        Catch
-
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         form1.dbCon_local.Close()
     End Sub

@@ -241,10 +241,14 @@ Public Class fichtotal
         y += textH
 
         ' Another page is requested only when rows stopped because the page filled up.
-        If (y >= 1100) Then
+        If (f < Filas) Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
         End If
+        FiledeImagen.Dispose()
+        body.Dispose()
+        bodyp.Dispose()
+        thankU.Dispose()
     End Sub
 End Class

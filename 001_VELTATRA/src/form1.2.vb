@@ -55,7 +55,7 @@ Partial Public Class form1
         ' Only id is created here. The other columns are added one by one below, all as
         ' varchar(40).
         strsql = "CREATE TABLE " & quoteident(tabla) & " (" & _
-        "  `id` int(11) NULL AUTO_INCREMENT," & _
+        "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
         "  PRIMARY KEY (`id`)" & _
         ") ENGINE=InnoDB;"
 
@@ -152,7 +152,8 @@ Partial Public Class form1
                 objReader = objCommand4.ExecuteReader()
             Catch ex As Exception
                 MsgBox("Error " & ex.ToString)
-
+                dbCon3.Close()
+                dbCon.Close()
                 Exit Sub
             End Try
 
@@ -271,8 +272,10 @@ Partial Public Class form1
 
         End While
 
+        objReader2.Close()
         objReader2 = Nothing
 
+        dbCon3.Close()
         dbCon.Close()
 
 

@@ -207,6 +207,7 @@ Partial Public Class form1
         Try
             reader = cmd.ExecuteReader
         Catch
+            dbCon_ext.Close()
             Exit Sub
         End Try
 
@@ -520,6 +521,7 @@ Partial Public Class form1
                 MsgBox("Error")
                 ' A failed query stops the loop, so the later terminals are skipped and Timer9 is
                 ' not started.
+                dbCon_local.Close()
                 Exit Sub
             End Try
 

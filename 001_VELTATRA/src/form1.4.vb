@@ -145,16 +145,19 @@ Partial Public Class form1
             Descargar_Archivo = False
             Exit Function
         End If
-        If Len(Dir(Path_Destino)) Then Kill(Path_Destino)
+        If Len(Dir(Path_Destino & ".tmp")) Then Kill(Path_Destino & ".tmp")
         On Error Resume Next
 
-        '-- Descargamos el archivo con la ayuda de MyNetwork
+        '-- Descargamos el archivo con la ayuda de MyNetwork, junto al destino: el archivo que
+        '-- habia solo se sustituye si la descarga termina bien.
         '----------------------------------------------------
-        My.Computer.Network.DownloadFile(Url, Path_Destino)
+        My.Computer.Network.DownloadFile(Url, Path_Destino & ".tmp")
         '-- Comprobamos que no ha habido ningún error (p.ej. archivo inexistente) y devolvemos
         '-- valor a la función.
         '-----------------------------------------------------------------------------------------
         If Err.Number = 0 Then
+            If Len(Dir(Path_Destino)) Then Kill(Path_Destino)
+            Rename(Path_Destino & ".tmp", Path_Destino)
             Descargar_Archivo = True
         Else
             MsgBox(Err.Description)
@@ -223,11 +226,16 @@ Partial Public Class form1
                 ShowNoUser()
                 Exit Function
             End Try
+            ' An ID without a user row is unknown, as an unmatched finger is.
+            id_usu_term1 = "----"
+            nom_usu_term1 = "Desconocido"
+            textcompro2.Text = "Desconocido"
             While data.Read()
                 textcompro2.Text = data("Nombre") & " " & data("apellidos")
                 nom_usu_term1 = data("Nombre") & " " & data("apellidos")
                 id_usu_term1 = sUserIDPassed
             End While
+            If id_usu_term1 = "----" Then ShowNoUser()
 
             data = Nothing
             dbCon.Close()
@@ -276,11 +284,16 @@ Partial Public Class form1
                 ShowNoUser2()
                 Exit Function
             End Try
+            ' An ID without a user row is unknown, as an unmatched finger is.
+            id_usu_term2 = "----"
+            nom_usu_term2 = "Desconocido"
+            textcompro2.Text = "Desconocido"
             While data.Read()
                 textcompro2.Text = data("Nombre") & " " & data("apellidos")
                 nom_usu_term2 = data("Nombre") & " " & data("apellidos")
                 id_usu_term2 = sUserIDPassed
             End While
+            If id_usu_term2 = "----" Then ShowNoUser2()
 
             data = Nothing
             dbCon.Close()
@@ -328,12 +341,13 @@ Partial Public Class form1
             textcompro.Text = data("id")
             textcompro2.Text = data("Nombre") & " " & data("apellidos")
             nom_usu_term1 = data("nombre") & " " & data("apellidos")
-            id_usu_term1 = sUserFIR
+            id_usu_term1 = data("id")
         End While
         data = Nothing
         If iduser <> "" Then
             dbCon.Close()
         Else
+            dbCon.Close()
             textcompro.Text = "----"
             textcompro2.Text = "Desconocido"
             GroupBox2.Visible = True
@@ -372,12 +386,13 @@ Partial Public Class form1
             textcompro.Text = data("id")
             textcompro2.Text = data("Nombre") & " " & data("apellidos")
             nom_usu_term2 = data("nombre") & " " & data("apellidos")
-            id_usu_term2 = sUserFIR
+            id_usu_term2 = data("id")
         End While
         data = Nothing
         If iduser <> "" Then
             dbCon.Close()
         Else
+            dbCon.Close()
             textcompro.Text = "----"
             textcompro2.Text = "Desconocido"
             GroupBox2.Visible = True

@@ -12,6 +12,19 @@ Partial Public Class form1
     Dim ult_hora1 As Date
     Dim nhorariora As Int32
     Public num_menu_term_1 As String
+    ''' <summary>
+    ''' The id of the department at each position of the department lists; position 0 is
+    ''' "Escoja Departamento".
+    ''' </summary>
+    Public ids_departamentos As New List(Of Integer)
+
+    ''' <summary>
+    ''' The id of the department chosen at position posicion of a department list; 0 when none is.
+    ''' </summary>
+    Public Function IdDepartamento(ByVal posicion As Integer) As Integer
+        If posicion < 1 Or posicion >= ids_departamentos.Count Then Return 0
+        Return ids_departamentos(posicion)
+    End Function
 
     Private Function TablaTerminal(ByVal baseName As String) As String
         Return "`" & (baseName & server.Text).Replace("`", "``") & "`"
@@ -156,7 +169,8 @@ pe:
         secciones.depsec.SelectedIndex = 0
         secciones.depsecn.SelectedIndex = 0
         listusu.departamento.SelectedIndex = 0
-
+        ids_departamentos.Clear()
+        ids_departamentos.Add(0)
 
         If (Not dbCon Is Nothing) Then
             dbCon.Close()
@@ -183,6 +197,7 @@ pe:
             secciones.depsec.Items.Add(reader3("descripcion"))
             secciones.depsecn.Items.Add(reader3("descripcion"))
             listusu.departamento.Items.Add(reader3("descripcion"))
+            ids_departamentos.Add(reader3("id"))
         End While
         reader3 = Nothing
         dbCon.Close()
@@ -229,15 +244,18 @@ pe:
         com.Parameters.AddWithValue("@anacimiento", altausuario.ANACIMIENTOALTA.Text)
         com.Parameters.AddWithValue("@cargo", altausuario.CARGOALTA.Text)
         com.Parameters.AddWithValue("@infoextra", altausuario.INFOEXTRAALTA.Text)
-        com.Parameters.AddWithValue("@departamento", CStr(altausuario.departamentoALTA.SelectedIndex))
+        com.Parameters.AddWithValue("@departamento", CStr(IdDepartamento(altausuario.departamentoALTA.SelectedIndex)))
         com.Parameters.AddWithValue("@seccion", If(addseccion, ""))
-        com.Parameters.AddWithValue("@horario", CStr(altausuario.horarioALTA.SelectedIndex))
+        com.Parameters.AddWithValue("@horario", If(altausuario.horarioALTA.SelectedIndex > 0, CStr(altausuario.horarioALTA.SelectedItem), "0"))
         com.Parameters.AddWithValue("@activo", val_activo)
         com.Parameters.AddWithValue("@password", altausuario.TextBox1.Text)
         com.CommandType = CommandType.Text
 
-        com.ExecuteNonQuery()
-        dbCon.Close()
+        Try
+            com.ExecuteNonQuery()
+        Finally
+            dbCon.Close()
+        End Try
 
     End Sub
     Sub Guardar_parte()
@@ -314,7 +332,7 @@ pe:
         Dim com As MySqlCommand
         com = New MySqlCommand()
         com.Connection = dbCon
-        com.CommandText = "SELECT * FROM " & TablaTerminal("secciones") & " where ndepartamento = " & altausuario.departamentoALTA.SelectedIndex
+        com.CommandText = "SELECT * FROM " & TablaTerminal("secciones") & " where ndepartamento = " & IdDepartamento(altausuario.departamentoALTA.SelectedIndex)
         com.CommandType = CommandType.Text
 
         Dim reader3 As IDataReader
@@ -406,7 +424,7 @@ pe:
         Dim ultimoid As Integer
 
         While reader3.Read()
-            ultimoid = Val(reader3("id"))
+            ultimoid = Math.Max(ultimoid, Val(reader3("id")))
         End While
         reader3.Close()
         reader3 = Nothing
@@ -440,7 +458,7 @@ pe:
         Dim ultimoid As Integer
 
         While reader3.Read()
-            ultimoid = Val(reader3("id"))
+            ultimoid = Math.Max(ultimoid, Val(reader3("id")))
         End While
         reader3.Close()
         reader3 = Nothing
@@ -469,7 +487,7 @@ pe:
         reader = com.ExecuteReader()
 
         While reader.Read()
-            ultimoid = Val(reader("id"))
+            ultimoid = Math.Max(ultimoid, Val(reader("id")))
         End While
         reader.Close()
         reader = Nothing
@@ -530,7 +548,7 @@ pe:
         End If
         dbCon.Open()
         com.Connection = dbCon
-        com.CommandText = "SELECT * FROM " & TablaTerminal("secciones") & " where ndepartamento = " & secciones.depsec.SelectedIndex
+        com.CommandText = "SELECT * FROM " & TablaTerminal("secciones") & " where ndepartamento = " & IdDepartamento(secciones.depsec.SelectedIndex)
         com.CommandType = CommandType.Text
 
         com.Connection = dbCon
@@ -579,7 +597,7 @@ pe:
         Dim ultimoid As Integer
 
         While reader3.Read()
-            ultimoid = reader3("id")
+            ultimoid = Math.Max(ultimoid, reader3("id"))
         End While
         reader3.Close()
         reader3 = Nothing

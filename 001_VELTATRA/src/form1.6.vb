@@ -16,7 +16,7 @@ Partial Public Class form1
         Dim cmd2 As New MySqlCommand
         cmd2.CommandText = "INSERT INTO " + NombreTabla("secciones") + " (ndepartamento, seccion,password)" _
                          & " values(@ndepartamento, @seccion, @password)"
-        cmd2.Parameters.AddWithValue("@ndepartamento", CStr(secciones.depsec.SelectedIndex))
+        cmd2.Parameters.AddWithValue("@ndepartamento", CStr(IdDepartamento(secciones.depsec.SelectedIndex)))
         cmd2.Parameters.AddWithValue("@seccion", secciones.descseccion.Text)
         cmd2.Parameters.AddWithValue("@password", secciones.TextBox1.Text)
         cmd2.CommandType = CommandType.Text
@@ -35,7 +35,7 @@ Partial Public Class form1
                              & " set seccion= @seccion, ndepartamento= @ndepartamento, password= @password" _
                              & " Where ID = @id"
         cmd2.Parameters.AddWithValue("@seccion", secciones.descseccionn.Text)
-        cmd2.Parameters.AddWithValue("@ndepartamento", CStr(secciones.depsecn.SelectedIndex))
+        cmd2.Parameters.AddWithValue("@ndepartamento", CStr(IdDepartamento(secciones.depsecn.SelectedIndex)))
         cmd2.Parameters.AddWithValue("@password", secciones.TextBox3.Text)
         cmd2.Parameters.AddWithValue("@id", secciones.codseccionn.Text)
         cmd2.CommandType = CommandType.Text
@@ -77,7 +77,8 @@ Partial Public Class form1
         Dim reader2 As IDataReader
         cmd2 = New MySqlCommand
         cmd2.Connection = dbCon
-        cmd2.CommandText = ("SELECT * FROM " + NombreTabla("Departamentos"))
+        cmd2.CommandText = ("SELECT * FROM " + NombreTabla("Departamentos") + " where id = @id")
+        cmd2.Parameters.AddWithValue("@id", departamentos.coddepartamenton.Text)
         cmd2.CommandType = CommandType.Text
         Try
             reader2 = cmd2.ExecuteReader()
@@ -116,7 +117,7 @@ Partial Public Class form1
         End Try
 
         Do While reader2.Read()
-            nid = reader2("id")
+            nid = Math.Max(nid, reader2("id"))
         Loop
         reader2.Close()
         reader2 = Nothing

@@ -58,7 +58,7 @@ Partial Public Class form1
                 Case "0,0,2"
                     Dim comando15 As New MySqlCommand
                     comando15.Connection = dbCon
-                    comando15.CommandText = "SELECT * FROM " + NombreTabla("incidencias") + " where codusuario = " & x
+                    comando15.CommandText = "SELECT * FROM " + NombreTabla("incidencias") + " where codusuario = " & x & " order by id"
                     comando15.CommandType = CommandType.Text
                     Dim Registro11 As IDataReader
                     Try
@@ -67,8 +67,8 @@ Partial Public Class form1
                         MsgBox("Error")
                         Return
                     End Try
-                    ' Each row overwrites the three fields, so the values kept come from the last
-                    ' row the server returns for this user; a user without rows has none open. A
+                    ' Each row overwrites the three fields, so the values kept come from the user's
+                    ' latest incident (highest id); a user without rows has none open. A
                     ' row whose field fails to convert keeps whatever was assigned before the failure.
                     estadoinc = ""
                     While Registro11.Read()
@@ -300,9 +300,8 @@ Partial Public Class form1
                     Select Case Estado
                         Case "Entrada"
                             ' An entry exactly at lhe1 takes the early branch with zero
-                            ' difference. An entry at or after lhs2 assigns nothing, so the
-                            ' retraso, anticipo and tiempo_fichaje_term1 fields keep the previous
-                            ' clocking's values.
+                            ' difference. An entry at or after lhs2 is outside both spans and
+                            ' stores no lateness or earliness.
                             If h_Hora < lhs1 Then
                                 If h_Hora > lhe1 Then
                                     hora = lhe1
@@ -333,14 +332,16 @@ Partial Public Class form1
                                         tiempo_fichaje_term1 = "Llega Pronto " & tiempo_dif
                                     End If
                                 Else
-
+                                    retraso = "00:00"
+                                    anticipo = "00:00"
+                                    tiempo_fichaje_term1 = ""
                                 End If
                             End If
                         Case "Salida"
                             ' On exit retraso holds the time left early and anticipo the time
                             ' stayed late, measured against lhs1 before lhe2 and against lhs2
-                            ' after it. An exit exactly at lhe2 matches neither branch and keeps
-                            ' the previous values.
+                            ' after it. An exit exactly at lhe2 matches neither branch and stores
+                            ' no lateness or earliness.
                             If h_Hora < lhe2 Then
                                 If h_Hora < lhs1 Then
                                     hora = lhs1
@@ -371,7 +372,9 @@ Partial Public Class form1
                                         tiempo_fichaje_term1 = "Sale Tarde " & tiempo_dif
                                     End If
                                 Else
-
+                                    retraso = "00:00"
+                                    anticipo = "00:00"
+                                    tiempo_fichaje_term1 = ""
                                 End If
                             End If
                     End Select

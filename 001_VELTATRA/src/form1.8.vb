@@ -83,7 +83,7 @@ Partial Public Class form1
             Dim myReaderlast As MySqlDataReader
             last = New MySqlCommand
             last.Connection = dbCon
-            last.CommandText = "SELECT * FROM incidencias where codusuario = @codusuario"
+            last.CommandText = "SELECT * FROM incidencias where codusuario = @codusuario ORDER BY id"
             last.Parameters.AddWithValue("@codusuario", x)
             last.CommandType = CommandType.Text
             Try
@@ -94,8 +94,8 @@ Partial Public Class form1
                 Exit Sub
             End Try
 
-            ' Every row overwrites the three fields, so the values kept are those of the final row
-            ' the reader returns; a user without rows has none open.
+            ' Every row overwrites the three fields, so the values kept are those of the user's
+            ' latest incident (highest id); a user without rows has none open.
             estadoinc2 = ""
             Do While myReaderlast.Read()
                 Try
@@ -344,7 +344,7 @@ Partial Public Class form1
 
 
                     ' An arrival before lhs1 is measured against lhe1, and one before lhs2 against
-                    ' lhe2. Later arrivals do not set tiempo, retraso or anticipo here.
+                    ' lhe2. Later arrivals store no lateness or earliness.
                     If (horareal < lhs1) Then
                         If (horareal > lhe1) Then
 
@@ -384,6 +384,9 @@ Partial Public Class form1
 
 
                     Else
+                        retraso = "00:00"
+                        anticipo = "00:00"
+                        tiempo_fichaje_term2 = ""
                     End If
 
 
@@ -391,7 +394,8 @@ Partial Public Class form1
 
 
                     ' A clock-out before lhe2 is measured against lhs1, and one after lhe2 against
-                    ' lhs2. A clock-out exactly at lhe2 matches neither branch.
+                    ' lhs2. A clock-out exactly at lhe2 matches neither branch and stores no lateness
+                    ' or earliness.
                     If (horareal < lhe2) Then
 
                         If (horareal < lhs1) Then
@@ -433,7 +437,9 @@ Partial Public Class form1
                         End If
 
                     Else
-
+                        retraso = "00:00"
+                        anticipo = "00:00"
+                        tiempo_fichaje_term2 = ""
                     End If
 
             End Select

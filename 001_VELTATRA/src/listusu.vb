@@ -33,8 +33,8 @@ Public Class listusu
         reader.Close()
         form1.dbCon.Close()
 
-        departamento.SelectedIndex = dep
-        horario.SelectedIndex = hor
+        departamento.SelectedIndex = form1.ids_departamentos.IndexOf(dep)
+        horario.SelectedIndex = Math.Max(0, horario.Items.IndexOf(hor))
         llenarsecciones(secc)
     End Sub
 
@@ -54,7 +54,7 @@ Public Class listusu
         form1.dbCon.Open()
 
         Dim cmd As New MySqlCommand("SELECT * FROM `secciones" & form1.server.Text & "` WHERE ndepartamento = @ndepartamento", form1.dbCon)
-        cmd.Parameters.AddWithValue("@ndepartamento", departamento.SelectedIndex)
+        cmd.Parameters.AddWithValue("@ndepartamento", form1.IdDepartamento(departamento.SelectedIndex))
         Dim reader As IDataReader = cmd.ExecuteReader()
         Do While reader.Read()
             seccion.Items.Add(reader("id") & " - " & reader("seccion"))

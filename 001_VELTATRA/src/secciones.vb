@@ -21,7 +21,7 @@ Public Class secciones
     Private Sub DataGrid3_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid3.CellClick
         With DataGrid3.Rows(e.RowIndex)
             codseccionn.Text = .Cells("id").Value
-            depsecn.SelectedIndex = .Cells("ndepartamento").Value
+            depsecn.SelectedIndex = form1.ids_departamentos.IndexOf(.Cells("ndepartamento").Value)
             descseccionn.Text = .Cells("seccion").Value
             TextBox3.Text = .Cells("password").Value
         End With
