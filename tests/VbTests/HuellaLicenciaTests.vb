@@ -59,6 +59,22 @@ Public Class HuellaLicenciaTests
     End Sub
 
     <Fact>
+    Public Sub DescargarArchivo_SoloSustituyeLaBaseDeHuellasSiLaDescargaTermina()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(dir)
+        Dim destino As String = IO.Path.Combine(dir, "dcprhubc.fdb")
+        IO.File.WriteAllText(destino, "antigua")
+        IO.File.WriteAllText(IO.Path.Combine(dir, "nueva.fdb"), "nueva")
+        EnUI(Sub()
+                 Assert.False(F1.Descargar_Archivo(New Uri(IO.Path.Combine(dir, "no-existe.fdb")).AbsoluteUri, destino))
+                 Assert.Equal("antigua", IO.File.ReadAllText(destino))
+                 Assert.True(F1.Descargar_Archivo(New Uri(IO.Path.Combine(dir, "nueva.fdb")).AbsoluteUri, destino))
+                 Assert.Equal("nueva", IO.File.ReadAllText(destino))
+             End Sub)
+        IO.Directory.Delete(dir, True)
+    End Sub
+
+    <Fact>
     Public Sub NSDK_LoadDB_DeUnArchivoQueNoExiste_Falla()
         EnUI(Sub() Assert.NotEqual(0, VELTATRA.NSDK.NSDK_LoadDB(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".fdb"))))
     End Sub

@@ -36,7 +36,8 @@ Public Class ListadosIncidenciasTests
     Public Sub FichajesEmparejados_DaLosParesYElTotalDeHoras()
         EnUI(Sub()
                  Dim id As Integer = Usuario("Emparejado")
-                 Fichaje(id, "2024-03-04", "08:00:00", "Entrada")
+                 ' Only the first clocking has a lateness; the others have none to read.
+                 Filas("INSERT INTO fichajes (codusuario, usuario, fecha, hora, retraso, ES) VALUES (@p0, 'x', '2024-03-04', '08:00:00', '00:10:00', 'Entrada')", CStr(id))
                  Fichaje(id, "2024-03-04", "12:00:00", "Salida")
                  Fichaje(id, "2024-03-04", "13:00:00", "Entrada")
                  Fichaje(id, "2024-03-04", "16:30:00", "Salida")
@@ -47,6 +48,8 @@ Public Class ListadosIncidenciasTests
                  F1.creartablatempfichajesemparaejados()
                  Assert.Equal(2, CType(Forms.fichemp.DataGrid4.DataSource, DataView).Count)
                  Assert.Equal("Total Horas Trabajadas : 07:30:00", Forms.fichemp.thoras.Text)
+                 Assert.Equal("Total Horas Perdidas del Horario: 00:10:00", Forms.fichemp.tretraso.Text)
+                 Assert.Equal({CStr(id)}, Filas("SELECT DISTINCT codusuario FROM temporal").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
              End Sub)
     End Sub
 
@@ -131,11 +134,24 @@ Public Class ListadosIncidenciasTests
     <Fact>
     Public Sub EmpleadosEnIncidencia_MuestraAlUsuarioConIncidenciaAbierta()
         EnUI(Sub()
+                 ' Right after another user's open incidence of another kind, on either terminal, a
+                 ' user with no incidences opens one of his own.
+                 Dim otro As Integer = Usuario("Abierta")
+                 Filas("INSERT INTO incidencias (codusuario, incidencia, estado) VALUES (@p0, '3', 'Iniciada')", CStr(otro))
+                 Dim id2 As Integer = Usuario("Ausente2")
+                 F1.inci_term2 = "1"
+                 For Each u As Integer In {otro, id2}
+                     F1.num_menu_term_2 = "0,0,2"
+                     F1.anotar_fichaje2(u)
+                 Next
                  Dim id As Integer = Usuario("Ausente")
                  F1.inci_term1 = "1"
-                 F1.num_menu_term_1 = "0,0,2"
-                 F1.anotar_fichaje(id)
+                 For Each u As Integer In {otro, id}
+                     F1.num_menu_term_1 = "0,0,2"
+                     F1.anotar_fichaje(u)
+                 Next
                  CerrarGlobo()
+                 Assert.Equal("Iniciada", Filas("SELECT estado FROM incidencias WHERE codusuario = @p0", CStr(id2)).Rows(0)(0))
                  F1.EmpleadosEnIncidenciaActualementeToolStripMenuItem.PerformClick()
                  Dim v As DataView = CType(Forms.listado.DataGrid1.DataSource, DataView)
                  v.RowFilter = "codusuario = '" & id & "'"

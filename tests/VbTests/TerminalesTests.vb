@@ -104,6 +104,25 @@ Public Class TerminalesTests
     End Sub
 
     <Fact>
+    Public Sub ConfiTerminal_ClicEnLaCabeceraOSinServidorNoRompe()
+        EnUI(Sub()
+                 UsuariosHorariosTests.Abrir(F1.TerminalBiometricoToolStripMenuItem, VELTATRA.My.MyProject.Forms.confiterminal,
+                     Sub(ct)
+                         ' The form's own handler, as .NET raises it for a header click (row -1) and for row 0.
+                         Dim clic As Reflection.MethodInfo = GetType(VELTATRA.confiterminal).GetMethod("DataGrid2_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                         clic.Invoke(ct, {ct.DataGrid2, New DataGridViewCellEventArgs(0, -1)})
+                         Dim local As MySql.Data.MySqlClient.MySqlConnection = F1.dbCon_local
+                         Try
+                             F1.dbCon_local = New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=1;uid=root;password=" & Pass)
+                             clic.Invoke(ct, {ct.DataGrid2, New DataGridViewCellEventArgs(0, 0)})
+                         Finally
+                             F1.dbCon_local = local
+                         End Try
+                     End Sub)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RecuperarConfiterminales_AbreElPuertoYPreparaYPitaElTerminal()
         Using t As UdpClient = Terminal()
             EnUI(Sub() F1.recuperar_confiterminales())
@@ -124,6 +143,11 @@ Public Class TerminalesTests
             Enviar(t, 1, "KEY|1")
             Assert.Equal("DISPLAY|" & VELTATRA.Kimlib0.StringLen20(">1.- Incidencia") & VELTATRA.Kimlib0.StringLen20("2.- Fichaje"), Recibir(t, 1, "DISPLAY|"))
             Assert.True(Esperar(Function() F1.num_menu_term_1 = "0,0"))
+            ' Up on option 1 keeps the cursor there, so confirming asks for the incidence.
+            Enviar(t, 1, "KEY|C")
+            Enviar(t, 1, "KEY|A")
+            Assert.NotEqual("", Recibir(t, 1, "1.1.- N. Incidencia?"))
+            Assert.True(Esperar(Function() F1.num_menu_term_1 = "0,0,1"))
         End Using
     End Sub
 
@@ -203,6 +227,15 @@ Public Class TerminalesTests
             Assert.StartsWith("DISPLAY|Dedal Prueba", Recibir(t, 1, "Dedal Prueba"))
         End Using
         Assert.Equal("Entrada", Fichajes(id).Rows(0)("ES"))
+        ' A finger whose ID has no user is unknown and clocks nobody.
+        Reposo1()
+        Huellas("9999|HUELLA-FANTASMA-0123456789abcdef")
+        IO.File.WriteAllText(Dedo, "HUELLA-FANTASMA-0123456789abcdef")
+        Using t As UdpClient = Terminal()
+            Enviar(t, 1, "KEY|A")
+            Assert.NotEqual("", Recibir(t, 1, "NO IDENTIFICADO"))
+        End Using
+        Assert.Equal(1, Fichajes(id).Rows.Count)
     End Sub
 
     <Fact>
@@ -298,6 +331,13 @@ Public Class TerminalesTests
         Dim f As DataTable = Fichajes(id)
         Assert.Equal({"Entrada", "Salida"}, f.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("ES"))))
         Assert.Equal(TimeSpan.Parse(f.Rows(0)("hora")), TimeSpan.Parse(f.Rows(0)("retraso")))
+        ' A finger whose ID has no user is unknown and clocks nobody.
+        Huellas("9999|HUELLA-FANTASMA-fedcba9876543210")
+        Using t As UdpClient = Terminal()
+            Enviar(t, 2, "FP|F|HUELLA-FANTASMA-fedcba9876543210")
+            Assert.NotEqual("", Recibir(t, 2, "NO IDENTIFICADO"))
+        End Using
+        Assert.Equal(2, Fichajes(id).Rows.Count)
     End Sub
 
     <Fact>

@@ -58,7 +58,7 @@ Public Class UsuariosHorariosTests
     Private Shared Function NuevaSeccion(ByVal dep As Integer, ByVal nombre As String) As Integer
         Abrir(F1.SeccionesToolStripMenuItem1, Forms.secciones,
               Sub(f)
-                  f.depsec.SelectedIndex = dep
+                  f.depsec.SelectedIndex = F1.ids_departamentos.IndexOf(dep)
                   f.descseccion.Text = nombre
                   f.Button1.PerformClick()
               End Sub)
@@ -92,7 +92,7 @@ Public Class UsuariosHorariosTests
                   codigo = CInt(f.codalta.Text)
                   f.nombrealta.Text = "Ana"
                   f.apellidosalta.Text = apellidos
-                  f.departamentoALTA.SelectedIndex = dep
+                  f.departamentoALTA.SelectedIndex = F1.ids_departamentos.IndexOf(dep)
                   f.seccionalta.SelectedIndex = f.seccionalta.Items.IndexOf(seccion)
                   f.horarioALTA.SelectedIndex = f.horarioALTA.Items.IndexOf(horario)
                   f.Button1.PerformClick()
@@ -104,6 +104,9 @@ Public Class UsuariosHorariosTests
     <Fact>
     Public Sub Alta_GuardaDepartamentoSeccionYHorarioYAvanzaElCodigo()
         EnUI(Sub()
+                 ' Ids with gaps, as left by rows deleted on the server: the ids chosen are stored, not list positions.
+                 Filas("ALTER TABLE departamentos AUTO_INCREMENT = " & (Filas("SELECT MAX(id) FROM departamentos").Rows(0)(0) + 5))
+                 Filas("INSERT INTO horarios (id) SELECT MAX(id) + 5 FROM horarios")
                  Dim dep As Integer = NuevoDepartamento("DepAlta")
                  Dim sec As Integer = NuevaSeccion(dep, "SecAlta")
                  Dim hor As Integer = NuevoHorario(True, True, True, True, True, False, False)
@@ -168,9 +171,9 @@ Public Class UsuariosHorariosTests
                  NuevaSeccion(depA, "SecDeA")
                  Abrir(F1.SeccionesToolStripMenuItem, Forms.secciones,
                        Sub(f)
-                           f.depsec.SelectedIndex = depA
+                           f.depsec.SelectedIndex = F1.ids_departamentos.IndexOf(depA)
                            Assert.Contains("SecDeA", Columna(f.DataGrid3, "seccion"))
-                           f.depsec.SelectedIndex = depB
+                           f.depsec.SelectedIndex = F1.ids_departamentos.IndexOf(depB)
                            Assert.DoesNotContain("SecDeA", Columna(f.DataGrid3, "seccion"))
                        End Sub)
              End Sub)
@@ -198,6 +201,17 @@ Public Class UsuariosHorariosTests
                  Dim fila As DataRow = Filas("select * from fichajes where codusuario = @p0", id).Rows(0)
                  Assert.Equal("Entrada", fila("ES"))
                  Assert.Equal(Format(entrada, "HH:mm") & ":00", Format(CDate(fila("hora")).Subtract(CDate(fila("retraso")).TimeOfDay), "HH:mm:ss"))
+                 ' An entry after both spans of the day stores no lateness nor earliness, on either terminal, not the previous clocking's.
+                 Dim temprano As Integer = Filas("INSERT INTO horarios (lhe1,lhs1,lhe2,lhs2,mhe1,mhs1,mhe2,mhs2,xhe1,xhs1,xhe2,xhs2,jhe1,jhs1,jhe2,jhs2,vhe1,vhs1,vhe2,vhs2,she1,shs1,she2,shs2,dhe1,dhs1,dhe2,dhs2) " &
+                                                 "VALUES ('00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00','00:00'); SELECT LAST_INSERT_ID()").Rows(0)(0)
+                 For Each terminal As Integer In {1, 2}
+                     F1.anotar_fichaje(id)
+                     Dim otro As Integer = Filas("INSERT INTO usuarios (nombre, horario) VALUES ('Fuera', @p0); SELECT LAST_INSERT_ID()", temprano).Rows(0)(0)
+                     F1.num_menu_term_2 = "0"
+                     If terminal = 1 Then F1.anotar_fichaje(otro) Else F1.anotar_fichaje2(otro)
+                     Dim r As DataRow = Filas("select retraso, anticipo from fichajes where codusuario = @p0", otro).Rows(0)
+                     Assert.Equal({TimeSpan.Zero, TimeSpan.Zero}, {CDate(r("retraso")).TimeOfDay, CDate(r("anticipo")).TimeOfDay})
+                 Next
              End Sub)
     End Sub
 
