@@ -144,6 +144,7 @@ Public Class ListadosIncidenciasTests
                      F1.num_menu_term_2 = "0,0,2"
                      F1.anotar_fichaje2(u)
                  Next
+                 CerrarGlobo()
                  Dim id As Integer = Usuario("Ausente")
                  F1.inci_term1 = "1"
                  For Each u As Integer In {otro, id}

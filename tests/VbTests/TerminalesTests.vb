@@ -106,19 +106,21 @@ Public Class TerminalesTests
     <Fact>
     Public Sub ConfiTerminal_ClicEnLaCabeceraOSinServidorNoRompe()
         EnUI(Sub()
-                 UsuariosHorariosTests.Abrir(F1.TerminalBiometricoToolStripMenuItem, VELTATRA.My.MyProject.Forms.confiterminal,
-                     Sub(ct)
-                         ' The form's own handler, as .NET raises it for a header click (row -1) and for row 0.
-                         Dim clic As Reflection.MethodInfo = GetType(VELTATRA.confiterminal).GetMethod("DataGrid2_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                         clic.Invoke(ct, {ct.DataGrid2, New DataGridViewCellEventArgs(0, -1)})
-                         Dim local As MySql.Data.MySqlClient.MySqlConnection = F1.dbCon_local
-                         Try
-                             F1.dbCon_local = New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=1;uid=root;password=" & Pass)
-                             clic.Invoke(ct, {ct.DataGrid2, New DataGridViewCellEventArgs(0, 0)})
-                         Finally
-                             F1.dbCon_local = local
-                         End Try
-                     End Sub)
+                 Using ct As New VELTATRA.confiterminal()
+                     ct.Show()
+                     ct.DataGrid2.Columns.Add("id", "id")
+                     ct.DataGrid2.Rows.Add(1)
+                     ' The form's own handler, as .NET raises it for a header click (row -1) and for row 0.
+                     Dim clic As Reflection.MethodInfo = GetType(VELTATRA.confiterminal).GetMethod("DataGrid2_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                     clic.Invoke(ct, {ct.DataGrid2, New DataGridViewCellEventArgs(0, -1)})
+                     Dim local As MySql.Data.MySqlClient.MySqlConnection = F1.dbCon_local
+                     Try
+                         F1.dbCon_local = New MySql.Data.MySqlClient.MySqlConnection("server=127.0.0.1;port=1;uid=root;password=" & Pass)
+                         clic.Invoke(ct, {ct.DataGrid2, New DataGridViewCellEventArgs(0, 0)})
+                     Finally
+                         F1.dbCon_local = local
+                     End Try
+                 End Using
              End Sub)
     End Sub
 
