@@ -9,15 +9,15 @@ namespace PrKBIOMAXctl
     [global::System.Runtime.InteropServices.Guid("64b4d06c-e163-47f2-b604-52b906913818")]
     public interface __KBIOMAXctl
     {
-        void AnsInputUART(ref byte a, ref string b, ref string c);
+        void AnsInputUART(ref byte numUART, ref string ins, ref string data);
         void AnsUserNum(ref byte a, ref byte b);
         void AnsUserGet(ref byte a, ref byte b, ref string c);
         void AnsUserChk(ref byte a);
         void AnsUserAdd(ref byte a);
         void AnsUserDel(ref byte a);
         void AnsUserDelAll(ref byte a);
-        void OnKey(ref string a);
-        void OnTrack(ref string a);
+        void OnKey(ref string key);
+        void OnTrack(ref string track);
         void AnsAutonomousIdentify(ref byte a, ref string b);
         void AnsAutonomousIdentifyV2(ref byte a, ref byte b, ref string c);
         void AnsLock(ref byte a);
@@ -68,19 +68,19 @@ namespace PrKBIOMAXctl
         void AnsEnableOptBar(ref byte a);
         void AnsDisableOptBar(ref byte a);
         void AnsOutputFP();
-        void AnsInputFP(ref string a, ref string b);
+        void AnsInputFP(ref string ins, ref string data);
         void AnsOutputUART();
     }
 
-    public delegate void __KBIOMAXctl_AnsInputUARTEventHandler(ref byte a, ref string b, ref string c);
+    public delegate void __KBIOMAXctl_AnsInputUARTEventHandler(ref byte numUART, ref string ins, ref string data);
     public delegate void __KBIOMAXctl_AnsUserNumEventHandler(ref byte a, ref byte b);
     public delegate void __KBIOMAXctl_AnsUserGetEventHandler(ref byte a, ref byte b, ref string c);
     public delegate void __KBIOMAXctl_AnsUserChkEventHandler(ref byte a);
     public delegate void __KBIOMAXctl_AnsUserAddEventHandler(ref byte a);
     public delegate void __KBIOMAXctl_AnsUserDelEventHandler(ref byte a);
     public delegate void __KBIOMAXctl_AnsUserDelAllEventHandler(ref byte a);
-    public delegate void __KBIOMAXctl_OnKeyEventHandler(ref string a);
-    public delegate void __KBIOMAXctl_OnTrackEventHandler(ref string a);
+    public delegate void __KBIOMAXctl_OnKeyEventHandler(ref string key);
+    public delegate void __KBIOMAXctl_OnTrackEventHandler(ref string track);
     public delegate void __KBIOMAXctl_AnsAutonomousIdentifyEventHandler(ref byte a, ref string b);
     public delegate void __KBIOMAXctl_AnsAutonomousIdentifyV2EventHandler(ref byte a, ref byte b, ref string c);
     public delegate void __KBIOMAXctl_AnsLockEventHandler(ref byte a);
@@ -131,6 +131,6 @@ namespace PrKBIOMAXctl
     public delegate void __KBIOMAXctl_AnsEnableOptBarEventHandler(ref byte a);
     public delegate void __KBIOMAXctl_AnsDisableOptBarEventHandler(ref byte a);
     public delegate void __KBIOMAXctl_AnsOutputFPEventHandler();
-    public delegate void __KBIOMAXctl_AnsInputFPEventHandler(ref string a, ref string b);
+    public delegate void __KBIOMAXctl_AnsInputFPEventHandler(ref string ins, ref string data);
     public delegate void __KBIOMAXctl_AnsOutputUARTEventHandler();
 }

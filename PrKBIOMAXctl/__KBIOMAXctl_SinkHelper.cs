@@ -98,15 +98,15 @@ namespace PrKBIOMAXctl
         /// the arguments to that delegate unchanged and in the same order. If the delegate is null,
         /// it does nothing, so unhandled notifications are dropped without any error.
         /// </summary>
-        public void AnsInputUART(ref byte a, ref string b, ref string c)
+        public void AnsInputUART(ref byte numUART, ref string ins, ref string data)
         {
             // The null check lets the sink work with any subset of handlers attached. Invoking a
             // null delegate would throw back into the caller of this notification.
             if (m_AnsInputUARTDelegate != null)
             {
-                // The arguments are passed by ref, so a handler can overwrite a, b or c. The
-                // caller of this method then sees the new values.
-                m_AnsInputUARTDelegate(ref a, ref b, ref c);
+                // The arguments are passed by ref, so a handler can overwrite numUART, ins or
+                // data. The caller of this method then sees the new values.
+                m_AnsInputUARTDelegate(ref numUART, ref ins, ref data);
                 return;
             }
         }
@@ -168,20 +168,20 @@ namespace PrKBIOMAXctl
         /// <summary>
         /// The string is forwarded unchanged. Any parsing of it happens in the handler.
         /// </summary>
-        public void OnKey(ref string a)
+        public void OnKey(ref string key)
         {
             if (m_OnKeyDelegate != null)
             {
-                m_OnKeyDelegate(ref a);
+                m_OnKeyDelegate(ref key);
                 return;
             }
         }
 
-        public void OnTrack(ref string a)
+        public void OnTrack(ref string track)
         {
             if (m_OnTrackDelegate != null)
             {
-                m_OnTrackDelegate(ref a);
+                m_OnTrackDelegate(ref track);
                 return;
             }
         }
@@ -690,11 +690,11 @@ namespace PrKBIOMAXctl
         /// Two strings are forwarded as they are. Either one may be null when it reaches the
         /// handler, since nothing is checked here.
         /// </summary>
-        public void AnsInputFP(ref string a, ref string b)
+        public void AnsInputFP(ref string ins, ref string data)
         {
             if (m_AnsInputFPDelegate != null)
             {
-                m_AnsInputFPDelegate(ref a, ref b);
+                m_AnsInputFPDelegate(ref ins, ref data);
                 return;
             }
         }
