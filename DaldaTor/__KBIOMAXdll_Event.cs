@@ -1,5 +1,5 @@
-// The provider's sink is 004's sink helper under another name: these aliases point the names
-// the provider uses at 004's sink helper and delegates.
+// The provider's sink is PrKBIOMAXctl's sink helper under another name: these aliases point the
+// names the provider uses at PrKBIOMAXctl's sink helper and delegates.
 global using __KBIOMAXdll_SinkHelper = PrKBIOMAXctl.__KBIOMAXctl_SinkHelper;
 global using __KBIOMAXdll_AnsInputFPEventHandler = PrKBIOMAXctl.__KBIOMAXctl_AnsInputFPEventHandler;
 global using __KBIOMAXdll_AnsOutputUARTEventHandler = PrKBIOMAXctl.__KBIOMAXctl_AnsOutputUARTEventHandler;

@@ -38,17 +38,16 @@ namespace DaldaTor {
         /// list.
         /// </summary>
         void Init() {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
             // Interface identifier of the outgoing event interface that the sink helper
-            // implements. FindConnectionPoint finds the connection point by this value, so it must
-            // match what the component exposes.
-            System.Guid tmpGuid = new System.Guid(new byte[] { 108, 208, 180, 100, 99, 225, 242, 71, 182, 4, 82, 185, 6, 145, 56, 24 });
+            // implements. FindConnectionPoint finds the connection point by this value.
+            System.Guid iid = typeof(PrKBIOMAXctl.__KBIOMAXctl).GUID;
 
             // The identifier is passed by ref and the connection point comes back through the out
             // parameter. A failing result surfaces as an exception before m_ConnectionPoint or the
             // list is touched, so the provider stays in its unsubscribed state.
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmpGuid, out tmp);
-            m_ConnectionPoint = tmp;
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             // Reached only while m_ConnectionPoint is null. On the shown paths the list is null at
             // that point too, so no live helper is dropped by this assignment.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
