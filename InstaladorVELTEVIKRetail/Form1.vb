@@ -5,7 +5,6 @@ Public Class Form1
     ''' path below is resolved against it.
     ''' </summary>
     Public AppPath As String = Application.StartupPath
-    Dim ruta As String
 
    
 
@@ -68,10 +67,8 @@ Public Class Form1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Try
-            Dim RUT As String
-            RUT = AppPath + "\Ayuda VELTEVIK Retail.chm"
             ' As with the installer buttons, a failure here is reported to the operator.
-            Help.ShowHelp(Me, RUT)
+            Help.ShowHelp(Me, AppPath + "\Ayuda VELTEVIK Retail.chm")
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error al Cargar ayuda", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -101,70 +98,22 @@ Public Class Form1
 
         Try
 
-            ' Each copy has its own Try, which passes the error on: a file that fails to copy ends
-            ' the copies, skips the registration and shows the guidance below.
-            Try
-                ' The destination drive comes from un_d, not the combo box. It is "C:" until
-                ' Establecer is pressed; choosing "D:" gives
-                ' "D:\windows\system32\PrKBIOMAXctl.oca".
-                FileCopy(AppPath + "\data\PrKBIOMAXctl.oca", "" + un_d.Text + "\windows\system32\PrKBIOMAXctl.oca")
-
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\PrKBIOMAXctl.ocx", "" + un_d.Text + "\windows\system32\PrKBIOMAXctl.ocx")
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\DaldaTor.dll", "" + un_d.Text + "\windows\system32\DaldaTor.dll")
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\NBioBSP.dll", "" + un_d.Text + "\windows\system32\NBioBSP.dll")
-
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\NBioBSPCOM.dll", "" + un_d.Text + "\windows\system32\NBioBSPCOM.dll")
-
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\PrKBIOMAXnet.dll", "" + un_d.Text + "\windows\system32\PrKBIOMAXnet.dll")
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\NSearch.dll", "" + un_d.Text + "\windows\system32\NSearch.dll")
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\MSADODC.DEP", "" + un_d.Text + "\windows\system32\MSADODC.DEP")
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\msadodc.ocx", "" + un_d.Text + "\windows\system32\msadodc.ocx")
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\adodb.dll", "" + un_d.Text + "\windows\system32\adodb.dll")
-            Catch
-                Throw
-            End Try
-            Try
-                FileCopy(AppPath + "\data\MySql.Data.dll", "" + un_d.Text + "\windows\system32\MySql.Data.dll")
-
-            Catch
-                Throw
-            End Try
+            ' A file that fails to copy ends the copies, skips the registration and shows the
+            ' guidance below.
+            ' The destination drive comes from un_d, not the combo box. It is "C:" until
+            ' Establecer is pressed; choosing "D:" gives
+            ' "D:\windows\system32\PrKBIOMAXctl.oca".
+            FileCopy(AppPath + "\data\PrKBIOMAXctl.oca", un_d.Text + "\windows\system32\PrKBIOMAXctl.oca")
+            FileCopy(AppPath + "\data\PrKBIOMAXctl.ocx", un_d.Text + "\windows\system32\PrKBIOMAXctl.ocx")
+            FileCopy(AppPath + "\data\DaldaTor.dll", un_d.Text + "\windows\system32\DaldaTor.dll")
+            FileCopy(AppPath + "\data\NBioBSP.dll", un_d.Text + "\windows\system32\NBioBSP.dll")
+            FileCopy(AppPath + "\data\NBioBSPCOM.dll", un_d.Text + "\windows\system32\NBioBSPCOM.dll")
+            FileCopy(AppPath + "\data\PrKBIOMAXnet.dll", un_d.Text + "\windows\system32\PrKBIOMAXnet.dll")
+            FileCopy(AppPath + "\data\NSearch.dll", un_d.Text + "\windows\system32\NSearch.dll")
+            FileCopy(AppPath + "\data\MSADODC.DEP", un_d.Text + "\windows\system32\MSADODC.DEP")
+            FileCopy(AppPath + "\data\msadodc.ocx", un_d.Text + "\windows\system32\msadodc.ocx")
+            FileCopy(AppPath + "\data\adodb.dll", un_d.Text + "\windows\system32\adodb.dll")
+            FileCopy(AppPath + "\data\MySql.Data.dll", un_d.Text + "\windows\system32\MySql.Data.dll")
             ' Registration comes after the copies because regsvr32 is pointed at the system32
             ' copies. Only these four files are registered. Quotes are stripped from the drive
             ' text so the quoted path stays one argument.
@@ -229,7 +178,7 @@ Public Class Form1
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         ' The combo box text is copied as typed, so any value becomes the drive prefix for the
         ' driver copies.
-        un_d.Text = ComboBox1.Text.ToString
+        un_d.Text = ComboBox1.Text
 
     End Sub
 
