@@ -77,7 +77,7 @@ Public Class TerminalesTests
         Return Filas("SELECT * FROM fichajes WHERE codusuario = @p0 ORDER BY id", CStr(id))
     End Function
 
-    ' #5 Terminal link and configuration
+    ' Terminal link and configuration
 
     <Fact>
     Public Sub ConfiTerminal_AnadeElTerminalYLoListaYCancelarDevuelveLaVentanaPrincipal()
@@ -166,7 +166,7 @@ Public Class TerminalesTests
         End Using
     End Sub
 
-    ' #6 Terminal 1
+    ' Terminal 1
 
     <Fact>
     Public Sub Tarjeta_FichaEntradaYSalidaConElRetrasoDeSuHorario()
@@ -317,7 +317,7 @@ Public Class TerminalesTests
         Assert.True(Esperar(Function() F1.num_menu_term_1 = "0" And Not F1.Timer2.Enabled))
     End Sub
 
-    ' #7 Terminal 2
+    ' Terminal 2
 
     <Fact>
     Public Sub Terminal2_HuellaFichaEntradaYSalida()
