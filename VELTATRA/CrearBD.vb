@@ -8,7 +8,7 @@ Public Class CrearBD
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If crear_bd() Then
-            MsgBox("Proceso Finalizado, es preciso reiniciar el programa", 0 + 0, Nothing)
+            MsgBox("Proceso Finalizado, es preciso reiniciar el programa", MsgBoxStyle.OkOnly, Nothing)
             ' As in Crear_BD_local, the new settings take effect on the next start.
             form1.Close()
             End
@@ -31,7 +31,7 @@ Public Class CrearBD
             Try
                 conexion.Open()
             Catch ex As MySqlException
-                MsgBox(ex.Message.ToString)
+                MsgBox(ex.Message)
                 Return False
             End Try
             PB.Value = 10

@@ -3,7 +3,6 @@ Imports System.Math
 
 Public Class Crear_BD_local
     Private x As Integer
-    Private y As Integer
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         PB.Visible = True
@@ -14,29 +13,23 @@ Public Class Crear_BD_local
 
         ' When checked, all database work is skipped and only the server and password are saved
         ' below.
-        If CheckBox1.Checked = True Then
-
-        Else
+        If CheckBox1.Checked = False Then
 
             Dim conexion As MySqlConnection
-            Dim conexion_actual As Boolean
-            conexion_actual = True
 
             Dim Cmd As MySqlCommand
 
             'Conexion con el servidor las tablas central se alojeraan en el mismo servidor local
-            Dim cadena As String = "server=" & serv.Text & ";uid=root;password=" & pass.Text & ";database="
             ' No default database is in the connection string, so every statement below names the
             ' schema explicitly.
-            conexion = New MySqlConnection(cadena)
+            conexion = New MySqlConnection("server=" & serv.Text & ";uid=root;password=" & pass.Text & ";database=")
             Try
 
                 conexion.Open()
 
             Catch ex As MySqlException
 
-                MsgBox(ex.Message.ToString)
-                conexion_actual = False
+                MsgBox(ex.Message)
             End Try
 
 
@@ -174,7 +167,7 @@ Public Class Crear_BD_local
         form1.serv_local = serv.Text
 
         My.Settings.Save()
-        MsgBox("Proceso Finalizado, es preciso reiniciar el programa", 0 + 0, Nothing)
+        MsgBox("Proceso Finalizado, es preciso reiniciar el programa", MsgBoxStyle.OkOnly, Nothing)
         ' The End statement after this ends the process, so the new settings take effect on the
         ' next start.
         form1.Close()

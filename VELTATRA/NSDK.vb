@@ -14,7 +14,7 @@ Module NSDK
     End Sub
 
     ' Lee la huella puesta en el lector y la devuelve como texto (FIR); "" si no hay huella.
-    Public Function NDSK_GetHuella() As String
+    Public Function NSDK_GetHuella() As String
         IniciarNBioBSP()
         If objNBioBSP.Device.Open() <> 0 Then Return ""
         If objNBioBSP.Extraction.Capture() <> 0 Then Return ""
@@ -22,7 +22,7 @@ Module NSDK
     End Function
 
     ' Busca la huella en la base cargada; devuelve el id de usuario guardado con ella, "" si no hay.
-    Public Function NDSK_IdentifyUser(ByVal fir As String, ByVal level As Integer) As String
+    Public Function NSDK_IdentifyUser(ByVal fir As String, ByVal level As Integer) As String
         IniciarNBioBSP()
         If fir = "" Then Return ""
         If objSearch.Identify(fir, level) <> 0 Then Return ""

@@ -60,7 +60,7 @@ Public Class confiterminal
         Try
             form1.dbCon_local.Open()
         Catch myerror As MySqlException
-            MsgBox(myerror.Message.ToString)
+            MsgBox(myerror.Message)
             Exit Sub
         End Try
 
@@ -131,7 +131,7 @@ Public Class confiterminal
         Try
             form1.dbCon_local.Open()
         Catch myerror As MySqlException
-            MsgBox(myerror.Message.ToString)
+            MsgBox(myerror.Message)
             Exit Sub
         End Try
 
@@ -195,7 +195,7 @@ Public Class confiterminal
         Try
             form1.dbCon_local.Open()
         Catch myerror As MySqlException
-            MsgBox(myerror.Message.ToString)
+            MsgBox(myerror.Message)
             Exit Sub
         End Try
 
@@ -259,7 +259,7 @@ Public Class confiterminal
         Try
             form1.dbCon_local.Open()
         Catch myerror As MySqlException
-            MsgBox(myerror.Message.ToString)
+            MsgBox(myerror.Message)
             Exit Sub
         End Try
 

@@ -5,8 +5,6 @@ Public Class fichtotal
     ''' </summary>
     Dim f As Integer
     Dim c As Integer
-    Dim ft As Integer
-    Dim ct As Integer
     Dim Filas
     Dim Columnas
 
@@ -133,12 +131,10 @@ Public Class fichtotal
     ''' </summary>
     Private Sub prt_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim y As Single = e.MarginBounds.Top
-        Dim x As Single = e.MarginBounds.Left
-        Dim textH As Single
         Dim Pos1 As New PointF()
         Dim body As New Font("Arial", 14, FontStyle.Bold)
         Dim bodyp As New Font("Arial", 8, FontStyle.Bold)
-        Dim thankU As Font
+        Dim normal As Font
         Dim FiledeImagen As System.Drawing.Image
         FiledeImagen = Drawing.Image.FromFile(IO.Path.Combine(Application.StartupPath, "Resources", "logotipo2.jpg"))
 
@@ -148,30 +144,22 @@ Public Class fichtotal
 
         e.Graphics.DrawString("VELTEVIK - Listado de Fichajes Totales", body, Brushes.Black, 130, 120)
         y = y + body.GetHeight(e.Graphics)
-        y = y + textH
 
-        thankU = New Font("Arial", 8, FontStyle.Regular)
-        e.Graphics.DrawString(empresa.nempresa.Text, thankU, Brushes.Black, 500, 35)
+        normal = New Font("Arial", 8, FontStyle.Regular)
+        e.Graphics.DrawString(empresa.nempresa.Text, normal, Brushes.Black, 500, 35)
 
-        y = y + thankU.GetHeight(e.Graphics)
-        y = y + textH
+        y = y + normal.GetHeight(e.Graphics)
 
-        e.Graphics.DrawString(empresa.nif.Text, thankU, Brushes.Black, 500, 50)
-        y = y + thankU.GetHeight(e.Graphics)
-        y = y + textH
+        e.Graphics.DrawString(empresa.nif.Text, normal, Brushes.Black, 500, 50)
+        y = y + normal.GetHeight(e.Graphics)
 
-        e.Graphics.DrawString(empresa.direccion.Text, thankU, Brushes.Black, 500, 65)
-        y = y + thankU.GetHeight(e.Graphics)
-        y = y + textH
+        e.Graphics.DrawString(empresa.direccion.Text, normal, Brushes.Black, 500, 65)
+        y = y + normal.GetHeight(e.Graphics)
 
-        e.Graphics.DrawString(empresa.telefono.Text, thankU, Brushes.Black, 500, 80)
-        y = y + thankU.GetHeight(e.Graphics)
-        y = y + textH
+        e.Graphics.DrawString(empresa.telefono.Text, normal, Brushes.Black, 500, 80)
+        y = y + normal.GetHeight(e.Graphics)
 
        
-
-            Dim q As Integer = 0
-            Dim fl As Integer = 175
 
         ' Row layout uses fixed page coordinates rather than the margins, placing the header row
         ' below the logo and company block.
@@ -195,12 +183,9 @@ Public Class fichtotal
                 End If
             Next
 
-        y = y + thankU.GetHeight(e.Graphics)
+        y = y + normal.GetHeight(e.Graphics)
 
-        fl = fl + 15
         posColumna = 10
-
-        Dim linea() As String = Nothing
 
 
         ' Rows stop at y = 1100. The footer sits below that at 1140.
@@ -208,7 +193,7 @@ Public Class fichtotal
 
             For c = 0 To Columnas - 1
 
-                e.Graphics.DrawString(datgr.Item(c, f).Value, thankU, Brushes.Black, posColumna, y)
+                e.Graphics.DrawString(datgr.Item(c, f).Value, normal, Brushes.Black, posColumna, y)
 
                 If c = 0 Then
                     posColumna = posColumna + 30
@@ -224,21 +209,15 @@ Public Class fichtotal
 
             Next
 
-            y = y + thankU.GetHeight(e.Graphics)
-            q = q + 1
+            y = y + normal.GetHeight(e.Graphics)
 
-            fl = fl + 15
-            linea = Nothing
             posColumna = 10
 
             f = f + 1
 
         End While
-        y += textH
-        y += textH
-        e.Graphics.DrawString("Informe Generado por VELTEVIK  el dia: " & Now.ToString & " - Filtro de busqueda desde el " & fechalistadosemp1.Text & " hasta el " & fechalistadosemp2.Text, thankU, Brushes.Black, 10, 1140)
-        y = y + thankU.GetHeight(e.Graphics)
-        y += textH
+        e.Graphics.DrawString("Informe Generado por VELTEVIK  el dia: " & Now.ToString & " - Filtro de busqueda desde el " & fechalistadosemp1.Text & " hasta el " & fechalistadosemp2.Text, normal, Brushes.Black, 10, 1140)
+        y = y + normal.GetHeight(e.Graphics)
 
         ' Another page is requested only when rows stopped because the page filled up.
         If (f < Filas) Then
@@ -249,6 +228,6 @@ Public Class fichtotal
         FiledeImagen.Dispose()
         body.Dispose()
         bodyp.Dispose()
-        thankU.Dispose()
+        normal.Dispose()
     End Sub
 End Class

@@ -10,7 +10,7 @@ Partial Public Class form1
 
     Dim ult_id1 As String
     Dim ult_hora1 As Date
-    Dim nhorariora As Int32
+    Dim horario_usuario As Int32
     Public num_menu_term_1 As String
     ''' <summary>
     ''' The id of the department at each position of the department lists; position 0 is
@@ -30,10 +30,9 @@ Partial Public Class form1
         Return "`" & (baseName & server.Text).Replace("`", "``") & "`"
     End Function
 
-    Private Function CodeSearch(ByVal xSearch As String, ByVal nombre As String) As Boolean
+    Private Function CodeSearch(ByVal id_usuario As String, ByVal nombre As String) As Boolean
         Dim com As MySqlCommand
         Dim reader3 As IDataReader
-        Dim stra As String
         Dim uActivo As Integer
         Dim uDiffMin As String
         Dim fichaseg As Boolean
@@ -58,7 +57,7 @@ Partial Public Class form1
         com = New MySqlCommand()
         com.Connection = dbCon3
         com.CommandText = "SELECT * FROM " & TablaTerminal("usuarios") & " where id = @id"
-        com.Parameters.AddWithValue("@id", xSearch)
+        com.Parameters.AddWithValue("@id", id_usuario)
         com.CommandType = CommandType.Text
 
         Try
@@ -74,12 +73,12 @@ Partial Public Class form1
                 textcompro2.Text = reader3("nombre") & " " & reader3("apellidos")
                 nom_usu_term1 = reader3("nombre") & " " & reader3("apellidos")
 
-                id_usu_term1 = xSearch
+                id_usu_term1 = id_usuario
             Catch
                 CodeSearch = False
             End Try
 
-            nhorariora = reader3("HORARIO")
+            horario_usuario = reader3("HORARIO")
             textcompro2.Text = reader3("nombre")
             uActivo = reader3("activo")
 
@@ -109,7 +108,7 @@ Partial Public Class form1
                 Exit Function
 
             End If
-            If My.Settings.controlar_seguidos = "1" And xSearch = ult_id1 And fichaseg = True Then
+            If My.Settings.controlar_seguidos = "1" And id_usuario = ult_id1 And fichaseg = True Then
 
                 strpresent2 = Kimlib0.StringLen20("  El Fichaje ya fue ")
                 strmsg2 = Kimlib0.StringLen20(" Registrado, Gracias")
@@ -130,7 +129,7 @@ Partial Public Class form1
                     GroupBox1.Visible = True
                 Case Else
                     tipo = "Fichaje"
-                    anotar_fichaje(xSearch)
+                    anotar_fichaje(id_usuario)
                     ShowWelcome(nom_usu_term1)
                     Exit Function
             End Select
@@ -204,23 +203,21 @@ pe:
     End Sub
     Sub Guardaralta()
         Dim val_activo As String
-        Dim str As Integer
+        Dim longitud As Integer
         Dim addseccion As String
-        Dim par As String
+        Dim caracter As String
         If altausuario.CheckBox1.Checked = True Then
             val_activo = 1
         Else
             val_activo = 0
         End If
 
-        str = Len(altausuario.seccionalta.SelectedItem.ToString)
+        longitud = Len(altausuario.seccionalta.SelectedItem.ToString)
 
-        For count = 1 To str
-            par = Mid(altausuario.seccionalta.SelectedItem.ToString, count, 1)
-            If par = " " Then
-                Dim count2
-                count2 = count - 1
-                addseccion = Mid(altausuario.seccionalta.SelectedItem.ToString, 1, count2)
+        For count = 1 To longitud
+            caracter = Mid(altausuario.seccionalta.SelectedItem.ToString, count, 1)
+            If caracter = " " Then
+                addseccion = Mid(altausuario.seccionalta.SelectedItem.ToString, 1, count - 1)
                 Exit For
             End If
         Next
@@ -260,10 +257,6 @@ pe:
     End Sub
     Sub Guardar_parte()
         Dim com As MySqlCommand
-        If crear_parte_trabajo.CheckBox1.Checked = True Then
-        Else
-        End If
-
 
         If (Not dbCon Is Nothing) Then
             dbCon.Close()
@@ -284,7 +277,7 @@ pe:
         com.Parameters.AddWithValue("@descripcion", crear_parte_trabajo.desc_p.Text)
         com.Parameters.AddWithValue("@fecha", crear_parte_trabajo.fecha_p.Text)
         com.Parameters.AddWithValue("@hora", crear_parte_trabajo.hora_p.Text)
-        com.Parameters.AddWithValue("@gravedad", CStr(crear_parte_trabajo.gravedad.SelectedItem & ""))
+        com.Parameters.AddWithValue("@gravedad", crear_parte_trabajo.gravedad.SelectedItem & "")
         com.CommandType = CommandType.Text
         Try
             com.ExecuteNonQuery()
@@ -527,12 +520,9 @@ pe:
         com.CommandText = "SELECT * FROM " & TablaTerminal("Departamentos")
         com.CommandType = CommandType.Text
 
-        com.Connection = dbCon
         dbDataAdapter = New MySqlDataAdapter(com)
         dbDataSet = New DataSet
         dbDataAdapter.Fill(dbDataSet)
-        Dim table As DataTable
-        table = dbDataSet.Tables(0)
         departamentos.DataGrid2.DataSource = dbDataSet.Tables(0).DefaultView
         dbCon.Close()
     End Sub
@@ -551,13 +541,10 @@ pe:
         com.CommandText = "SELECT * FROM " & TablaTerminal("secciones") & " where ndepartamento = " & IdDepartamento(secciones.depsec.SelectedIndex)
         com.CommandType = CommandType.Text
 
-        com.Connection = dbCon
         dbDataAdapter = New MySqlDataAdapter(com)
         dbDataSet = New DataSet
         Try
             dbDataAdapter.Fill(dbDataSet)
-            Dim table As DataTable
-            table = dbDataSet.Tables(0)
             secciones.DataGrid3.DataSource = dbDataSet.Tables(0).DefaultView
         Catch
             MsgBox("Por favor primero inserte Departamentos y Secciones")

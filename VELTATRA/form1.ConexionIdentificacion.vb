@@ -10,7 +10,6 @@ Partial Public Class form1
     Public id_usu_term1 As String
     Public nom_usu_term2 As String
     Public id_usu_term2 As String
-    Dim n As Integer
 
     Friend WithEvents ml As System.Windows.Forms.Label
     Friend WithEvents pass_usu As System.Windows.Forms.TextBox
@@ -130,7 +129,7 @@ Partial Public Class form1
             dbCon3.Close()
             dbCon_local.Close()
         Catch ex As MySqlException
-            MsgBox("No se creo la base de datos." & vbNewLine & ex.Message.ToString)
+            MsgBox("No se creo la base de datos." & vbNewLine & ex.Message)
             CrearBD.ShowDialog()
             blconex = False
         End Try
@@ -148,8 +147,8 @@ Partial Public Class form1
         If Len(Dir(Path_Destino & ".tmp")) Then Kill(Path_Destino & ".tmp")
         On Error Resume Next
 
-        '-- Descargamos el archivo con la ayuda de MyNetwork, junto al destino: el archivo que
-        '-- habia solo se sustituye si la descarga termina bien.
+        '-- Descargamos el archivo con la ayuda de My.Computer.Network, junto al destino: el
+        '-- archivo que habia solo se sustituye si la descarga termina bien.
         '----------------------------------------------------
         My.Computer.Network.DownloadFile(Url, Path_Destino & ".tmp")
         '-- Comprobamos que no ha habido ningún error (p.ej. archivo inexistente) y devolvemos
@@ -193,23 +192,19 @@ Partial Public Class form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim sUserFIR As String
-        Dim sUserID As String
         textcompro.Text = ""
-        sUserFIR = NDSK_GetHuella()
-        sUserID = UserIdentify(sUserFIR)
+        UserIdentify(NSDK_GetHuella())
     End Sub
     Function UserIdentify(ByVal sUserFIR As String) As String
         Dim sUserIDPassed As String
         Dim iduser As String
 
-        sUserIDPassed = NDSK_IdentifyUser(sUserFIR, 5)
+        sUserIDPassed = NSDK_IdentifyUser(sUserFIR, 5)
 
         If sUserIDPassed <> "" Then
             If Not dbCon Is Nothing Then : dbCon.Close() : End If
 
             dbCon.Open()
-            sUserIDPassed = sUserIDPassed
             sUserIDPassed = Microsoft.VisualBasic.Right(sUserIDPassed, 4)
             textcompro.Text = sUserIDPassed
             iduser = sUserIDPassed
@@ -261,13 +256,12 @@ Partial Public Class form1
         Dim sUserIDPassed As String
         Dim iduser As String
 
-        sUserIDPassed = NDSK_IdentifyUser(sUserFIR, 5)
+        sUserIDPassed = NSDK_IdentifyUser(sUserFIR, 5)
 
         If sUserIDPassed <> "" Then
             If Not dbCon Is Nothing Then : dbCon.Close() : End If
 
             dbCon.Open()
-            sUserIDPassed = sUserIDPassed
             sUserIDPassed = Microsoft.VisualBasic.Right(sUserIDPassed, 4)
             textcompro.Text = sUserIDPassed
             iduser = sUserIDPassed
@@ -314,7 +308,7 @@ Partial Public Class form1
         CodeSearch2(id_usu_term2, nom_usu_term2)
 
     End Function
-    Function UserIdentifytarjeta(ByVal sUserFIR As String) As String
+    Function UserIdentifytarjeta(ByVal sTarjeta As String) As String
         Dim iduser As String = ""
 
         textcompro.Text = "----"
@@ -327,7 +321,7 @@ Partial Public Class form1
         Dim dbCmd As New MySqlCommand
         dbCmd.Connection = dbCon
         dbCmd.CommandText = "SELECT * FROM " & TablaServidor("usuarios") & " where Tarjeta = @tarjeta;"
-        dbCmd.Parameters.AddWithValue("@tarjeta", sUserFIR)
+        dbCmd.Parameters.AddWithValue("@tarjeta", sTarjeta)
         dbCmd.CommandType = CommandType.Text
         Try
             data = dbCmd.ExecuteReader
@@ -351,15 +345,15 @@ Partial Public Class form1
             textcompro.Text = "----"
             textcompro2.Text = "Desconocido"
             GroupBox2.Visible = True
-            ntarjeta.Text = sUserFIR
-            UPDATE_CONFIGURACION(sUserFIR, 26)
+            ntarjeta.Text = sTarjeta
+            UPDATE_CONFIGURACION(sTarjeta, 26)
             ShowNoUser()
             Exit Function
         End If
         UserIdentifytarjeta = iduser
         CodeSearch(iduser, nom_usu_term1)
     End Function
-    Function UserIdentifytarjeta2(ByVal sUserFIR As String) As String
+    Function UserIdentifytarjeta2(ByVal sTarjeta As String) As String
         Dim iduser As String = ""
 
         textcompro.Text = "----"
@@ -372,7 +366,7 @@ Partial Public Class form1
         Dim dbCmd As New MySqlCommand
         dbCmd.Connection = dbCon
         dbCmd.CommandText = "SELECT * FROM " & TablaServidor("usuarios") & " where Tarjeta = @tarjeta;"
-        dbCmd.Parameters.AddWithValue("@tarjeta", sUserFIR)
+        dbCmd.Parameters.AddWithValue("@tarjeta", sTarjeta)
         dbCmd.CommandType = CommandType.Text
         Try
             data = dbCmd.ExecuteReader
@@ -396,15 +390,15 @@ Partial Public Class form1
             textcompro.Text = "----"
             textcompro2.Text = "Desconocido"
             GroupBox2.Visible = True
-            ntarjeta.Text = sUserFIR
-            UPDATE_CONFIGURACION(sUserFIR, 26)
+            ntarjeta.Text = sTarjeta
+            UPDATE_CONFIGURACION(sTarjeta, 26)
             ShowNoUser2()
             Exit Function
         End If
         UserIdentifytarjeta2 = iduser
         CodeSearch2(iduser, nom_usu_term2)
     End Function
-    Function UserIdentifymanual(ByVal sUserFIR As String) As String
+    Function UserIdentifymanual(ByVal sIdUsuario As String) As String
         If Not dbCon Is Nothing Then : dbCon.Close() : End If
 
         dbCon.Open()
@@ -416,7 +410,7 @@ Partial Public Class form1
         Dim dbCmd As New MySqlCommand
         dbCmd.Connection = dbCon
         dbCmd.CommandText = "SELECT * FROM " & TablaServidor("usuarios") & " where id = @id;"
-        dbCmd.Parameters.AddWithValue("@id", sUserFIR)
+        dbCmd.Parameters.AddWithValue("@id", sIdUsuario)
         dbCmd.CommandType = CommandType.Text
         Try
             data = dbCmd.ExecuteReader
@@ -430,19 +424,18 @@ Partial Public Class form1
             textcompro.Text = data("id")
             textcompro2.Text = data("Nombre") & " " & data("apellidos")
             nom_usu_term1 = data("nombre") & " " & data("apellidos")
-            id_usu_term1 = sUserFIR
+            id_usu_term1 = sIdUsuario
 
         End While
 
         data = Nothing
         dbCon.Close()
-        If iduser <> "" Then
-        Else
+        If iduser = "" Then
             textcompro.Text = "----"
             textcompro2.Text = "Desconocido"
             GroupBox2.Visible = True
-            ntarjeta.Text = sUserFIR
-            UPDATE_CONFIGURACION(sUserFIR, 26)
+            ntarjeta.Text = sIdUsuario
+            UPDATE_CONFIGURACION(sIdUsuario, 26)
             Exit Function
         End If
 

@@ -7,7 +7,7 @@ Imports System.Security.Cryptography.X509Certificates
 Partial Public Class form1
     Inherits System.Windows.Forms.Form
 
-    Private tt As Integer
+    Private ticks_oculto As Integer
     Private hora_ult_tike As String
     Public pass_usu_term1 As String
     Private id_usu_deID As String
@@ -203,26 +203,24 @@ Partial Public Class form1
     Private Sub Timer9_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer9.Tick
         ' Keeps this form hidden for 20 ticks and then shows it. The counter resets so the timer
         ' can be enabled again later.
-        If tt = 20 Then
+        If ticks_oculto = 20 Then
             dat.Hide()
             Timer9.Enabled = False
             Me.Show()
-            tt = 0
+            ticks_oculto = 0
         Else
             Me.Hide()
-            tt += 1
+            ticks_oculto += 1
         End If
     End Sub
     Private Sub CopiaDeSeguridadDeLaBaseDeDatosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         copia.ShowDialog()
     End Sub
     Private Sub KBIOMAXctl1_OnTrack(ByRef Track As String) Handles KBIOMAXctl1.OnTrack
-        Dim Len_Track As Integer
         Dim CardId As String
-        Len_Track = Len(Track)
         ' Drops the first character of the track and keeps the rest, so "X12345" becomes "12345".
         ' An empty track gives a length of -1, which Mid rejects with an exception.
-        CardId = Mid(Track, 2, Len_Track - 1)
+        CardId = Mid(Track, 2, Len(Track) - 1)
         ' A swipe during incident entry keeps the "0,0,2" state. From any other state the swipe is
         ' handled as a plain clocking under "0,2,1".
         If num_menu_term_1 <> "0,0,2" Then
@@ -290,8 +288,6 @@ Partial Public Class form1
             ' The relay time is ten times the number typed, so "3" gives 30. Text that is not a
             ' number gives 0.
             Ret = KBIOMAXctl1.ActivateRelay(1, Val(sirenas.TextBox1.Text) * 10)
-        Else
-            Exit Sub
         End If
 
     End Sub
@@ -323,7 +319,7 @@ Partial Public Class form1
     Private Sub KBIOMAXctl2_AnsInputUART(ByRef NumUART As Byte, ByRef Ins As String, ByRef Data As String) Handles KBIOMAXctl2.AnsInputUART
         TrataFP2(Ins, Data)
     End Sub
-    Private Function CodeSearch2(ByVal xSearch As String, ByVal nombre As String) As Boolean
+    Private Function CodeSearch2(ByVal id_usuario As String, ByVal nombre As String) As Boolean
         Dim activo As Integer
         Dim reader As IDataReader
         Dim Tmp_str As String
@@ -346,7 +342,7 @@ Partial Public Class form1
         Dim SearchCmd2 As New MySql.Data.MySqlClient.MySqlCommand
         SearchCmd2.Connection = dbCon3
         SearchCmd2.CommandText = "SELECT * FROM usuarios where id = @id"
-        SearchCmd2.Parameters.AddWithValue("@id", xSearch)
+        SearchCmd2.Parameters.AddWithValue("@id", id_usuario)
         SearchCmd2.CommandType = CommandType.Text
         ' A failed query shows a message and returns False without reading any rows.
         Try
@@ -366,7 +362,7 @@ Partial Public Class form1
             Catch
                 CodeSearch2 = False
             End Try
-            nhorariora = reader("HORARIO")
+            horario_usuario = reader("HORARIO")
             activo = reader("activo")
 
             Dim dif As String = "0,0"

@@ -18,24 +18,20 @@ Partial Public Class form1
     Private estadoinc As String
 
     ''' <summary>
-    ''' Records one identification for the user with id x, acting on the terminal state in
+    ''' Records one identification for the user id_usuario, acting on the terminal state in
     ''' num_menu_term_1. Nothing happens while tipo is "Comprobando".
     ''' </summary>
-    Public Sub anotar_fichaje(ByVal x As Integer)
-        If tipo = "Comprobando" Then
-
-        Else
+    Public Sub anotar_fichaje(ByVal id_usuario As Integer)
+        If tipo <> "Comprobando" Then
             ' In a .NET format pattern "/" is the culture's date separator, so the stored date
             ' follows the regional setting.
             Dim fech_actual_para_registro As String = Format(Now.Date, "yyyy/MM/dd")
-            Dim f_Time As TimeSpan = Now.TimeOfDay
             ' Converting a time-only string gives a Date whose date part is the default date, so
             ' h_Hora holds only the time of day. Schedule strings compared with it convert the
             ' same way, which makes those comparisons time-only.
-            Dim h_Hora As Date = f_Time.ToString
+            Dim h_Hora As Date = Now.TimeOfDay.ToString
             Dim hora As Date
             Dim tiempo_dif As Date
-            Dim date_d As Date
             Dim dia_num_registro As String
 
             Dim lhe1 As String
@@ -58,7 +54,7 @@ Partial Public Class form1
                 Case "0,0,2"
                     Dim comando15 As New MySqlCommand
                     comando15.Connection = dbCon
-                    comando15.CommandText = "SELECT * FROM " + NombreTabla("incidencias") + " where codusuario = " & x & " order by id"
+                    comando15.CommandText = "SELECT * FROM " + NombreTabla("incidencias") + " where codusuario = " & id_usuario & " order by id"
                     comando15.CommandType = CommandType.Text
                     Dim Registro11 As IDataReader
                     Try
@@ -84,11 +80,7 @@ Partial Public Class form1
                     ' for confirmation, and the next call in state "0,0,2,1" closes it.
                     If estadoinc = "Iniciada" Then
                         If (Not inci_act_term1 = inci_term1) Then
-                            Dim alfa11 As String
-                            Dim beta11 As String
-                            alfa11 = StringLen20("Incidencia N. " + inci_act_term1)
-                            beta11 = StringLen20("Iniciada, Finalizar?")
-                            KBIOMAXctl1.WriteDisplay(alfa11 + beta11)
+                            KBIOMAXctl1.WriteDisplay(StringLen20("Incidencia N. " + inci_act_term1) + StringLen20("Iniciada, Finalizar?"))
                             num_menu_term_1 = "0,0,2,1"
                             dbCon.Close()
 
@@ -120,7 +112,7 @@ Partial Public Class form1
 
                         Dim comando00 As New MySqlCommand
                         comando00.CommandText = "INSERT INTO " + NombreTabla("incidencias") + "(codusuario,usuario, fecha,hora_inicio,incidencia,estado) values(@codusuario,@usuario,@fecha,@hora_inicio,@incidencia,'Iniciada')"
-                        comando00.Parameters.AddWithValue("@codusuario", CStr(x))
+                        comando00.Parameters.AddWithValue("@codusuario", CStr(id_usuario))
                         comando00.Parameters.AddWithValue("@usuario", If(nom_usu_term1, ""))
                         comando00.Parameters.AddWithValue("@fecha", fech_actual_para_registro)
                         comando00.Parameters.AddWithValue("@hora_inicio", CStr(h_Hora))
@@ -162,7 +154,7 @@ Partial Public Class form1
                 Case Else
                     Dim comando As New MySqlCommand
                     comando.Connection = dbCon
-                    comando.CommandText = "SELECT * FROM " + NombreTabla("usuarios") + " where id = " & x
+                    comando.CommandText = "SELECT * FROM " + NombreTabla("usuarios") + " where id = " & id_usuario
                     comando.CommandType = CommandType.Text
                     Dim Registro As IDataReader
                     Try
@@ -202,14 +194,12 @@ Partial Public Class form1
                             estado_fichaje = "Salida"
 
                             Dim comando3 As New MySqlCommand
-                            comando3.CommandText = "update " + NombreTabla("usuarios") + " set DF= 'f' Where ID = '" & x & "'"
+                            comando3.CommandText = "update " + NombreTabla("usuarios") + " set DF= 'f' Where ID = '" & id_usuario & "'"
                             comando3.CommandType = CommandType.Text
                             comando3.Connection = dbCon2
                             comando3.ExecuteNonQuery()
 
                             Estado = "Salida"
-                        Else
-
                         End If
 
 
@@ -218,13 +208,11 @@ Partial Public Class form1
                             estado_fichaje = "Entrada"
 
                             Dim comando3 As New MySqlCommand
-                            comando3.CommandText = "update " + NombreTabla("usuarios") + " set DF= 'd' Where ID = '" & x & "'"
+                            comando3.CommandText = "update " + NombreTabla("usuarios") + " set DF= 'd' Where ID = '" & id_usuario & "'"
                             comando3.CommandType = CommandType.Text
                             comando3.Connection = dbCon2
                             comando3.ExecuteNonQuery()
                             Estado = "Entrada"
-                        Else
-
                         End If
 
                         dbCon2.Close()
@@ -233,9 +221,8 @@ Partial Public Class form1
                     Registro.Close()
                     Registro = Nothing
 
-                    date_d = Now.Date
                     ' Weekday counts from Monday: 1 selects the l* columns and 7 the d* columns.
-                    dia_num_registro = Weekday(date_d, FirstDayOfWeek.Monday)
+                    dia_num_registro = Weekday(Now.Date, FirstDayOfWeek.Monday)
 
                     Dim comando2 As New MySqlCommand
                     comando2.Connection = dbCon
@@ -383,7 +370,7 @@ Partial Public Class form1
                     ' fichajes and horarios are named directly, without the server.Text suffix
                     ' that NombreTabla adds.
                     comando10.CommandText = "INSERT INTO fichajes(codusuario,usuario, fecha,hora,retraso,anticipo,ES) values(@codusuario,@usuario,@fecha,@hora,@retraso,@anticipo,@es)"
-                    comando10.Parameters.AddWithValue("@codusuario", CStr(x))
+                    comando10.Parameters.AddWithValue("@codusuario", CStr(id_usuario))
                     comando10.Parameters.AddWithValue("@usuario", If(nom_usu_term1, ""))
                     comando10.Parameters.AddWithValue("@fecha", fech_actual_para_registro)
                     comando10.Parameters.AddWithValue("@hora", CStr(h_Hora))
@@ -395,7 +382,7 @@ Partial Public Class form1
                     comando10.Connection = dbCon
                     comando10.ExecuteNonQuery()
 
-                    ult_id1 = x
+                    ult_id1 = id_usuario
                     ult_hora1 = Now
                     ToolStripStatusLabel1.Text = "Ultimo registro " + Estado + " " + nom_usu_term1 + " a las " + Now.ToString
                     dbCon.Close()

@@ -28,11 +28,11 @@ Partial Public Class form1
 
 
     ''' <summary>
-    ''' Records one fingerprint event for user x. Depending on num_menu_term_2 it opens or closes a
-    ''' work incident, or toggles the user between Entrada and Salida and stores a clocking with its
-    ''' lateness or earliness. While tipo2 is "Comprobando" nothing is recorded.
+    ''' Records one fingerprint event for user id_usuario. Depending on num_menu_term_2 it opens or
+    ''' closes a work incident, or toggles the user between Entrada and Salida and stores a clocking
+    ''' with its lateness or earliness. While tipo2 is "Comprobando" nothing is recorded.
     ''' </summary>
-    Public Sub anotar_fichaje2(ByVal x As Integer)
+    Public Sub anotar_fichaje2(ByVal id_usuario As Integer)
 
 
         If (tipo2 = "Comprobando") Then
@@ -40,8 +40,7 @@ Partial Public Class form1
         End If
 
         Dim horario As String
-        Dim fecha As Date
-        Dim nombre_dia_sem As String
+        Dim num_dia_sem As String
         Dim lhe1 As String
         Dim lhe2 As String
         Dim lhs1 As String
@@ -58,17 +57,15 @@ Partial Public Class form1
         Dim DF As String
         Dim dia As String
         Dim M6 As MySqlCommand
-        Dim offset As TimeSpan
         Dim horareal As DateTime
         Dim tiempo As DateTime
 
         dia = Format(Now.Date, "yyyy/MM/dd")
 
         'Obtengo la hora real para comparar en los turnos libres'
-        offset = Now.TimeOfDay
         ' TimeSpan.ToString gives "hh:mm:ss.fffffff". CDate turns that into a time of day with no
         ' real date, so the comparisons against schedule times below compare clock times only.
-        horareal = CDate(offset.ToString())
+        horareal = CDate(Now.TimeOfDay.ToString())
 
         'Leer tipo entrada de ultima incidencia'
         If dbCon Is Nothing = False Then dbCon.Close()
@@ -84,7 +81,7 @@ Partial Public Class form1
             last = New MySqlCommand
             last.Connection = dbCon
             last.CommandText = "SELECT * FROM incidencias where codusuario = @codusuario ORDER BY id"
-            last.Parameters.AddWithValue("@codusuario", x)
+            last.Parameters.AddWithValue("@codusuario", id_usuario)
             last.CommandType = CommandType.Text
             Try
                 myReaderlast = last.ExecuteReader
@@ -114,14 +111,9 @@ Partial Public Class form1
                 ' incident whose id is held in idi_ult_inci_term2, so that field must keep its
                 ' value until then.
                 If (inci_act_term2 <> inci_term2) Then
-                    Dim dncharact20_inc As String
-                    Dim dncharact20_inc2 As String
-                    Dim statuscomp5 As Byte
                     ' Both messages pass through Kimlib0.StringLen20 and are sent to the display
                     ' as one string, first message first.
-                    dncharact20_inc = Kimlib0.StringLen20("Incidencia N. " & inci_act_term2)
-                    dncharact20_inc2 = Kimlib0.StringLen20("Iniciada, Finalizar?")
-                    statuscomp5 = (KBIOMAXctl2.WriteDisplay(dncharact20_inc & dncharact20_inc2))
+                    KBIOMAXctl2.WriteDisplay(Kimlib0.StringLen20("Incidencia N. " & inci_act_term2) & Kimlib0.StringLen20("Iniciada, Finalizar?"))
                     num_menu_term_2 = "0,0,2,1"
                     dbCon.Close()
                 Else
@@ -147,7 +139,7 @@ Partial Public Class form1
                 Dim ins_inc As MySqlCommand
                 ins_inc = New MySqlCommand
                 ins_inc.CommandText = "INSERT INTO incidencias(codusuario,usuario, fecha,hora_inicio,incidencia,estado) values(@codusuario,@usuario,@fecha,@hora_inicio,@incidencia,'Iniciada')"
-                ins_inc.Parameters.AddWithValue("@codusuario", x)
+                ins_inc.Parameters.AddWithValue("@codusuario", id_usuario)
                 ins_inc.Parameters.AddWithValue("@usuario", If(nom_usu_term2, ""))
                 ins_inc.Parameters.AddWithValue("@fecha", dia)
                 ins_inc.Parameters.AddWithValue("@hora_inicio", CStr(horareal))
@@ -187,7 +179,7 @@ Partial Public Class form1
             M = New MySqlCommand
             M.Connection = dbCon
             M.CommandText = "SELECT * FROM usuarios where id = @id"
-            M.Parameters.AddWithValue("@id", x)
+            M.Parameters.AddWithValue("@id", id_usuario)
             M.CommandType = CommandType.Text
 
             Try
@@ -214,7 +206,7 @@ Partial Public Class form1
                     ES = "Salida"
                     M5 = New MySqlCommand
                     M5.CommandText = "update usuarios set DF= 'f' Where ID = @id"
-                    M5.Parameters.AddWithValue("@id", x)
+                    M5.Parameters.AddWithValue("@id", id_usuario)
                     M5.CommandType = CommandType.Text
                     M5.Connection = dbCon2
                     Try
@@ -224,15 +216,13 @@ Partial Public Class form1
                     End Try
                     Estado2 = "Salida"
 
-                Else
-
                 End If
 
                 If (DF = "f") Then
                     ES = "Entrada"
                     M5 = New MySqlCommand
                     M5.CommandText = "update usuarios set DF= 'd' Where ID = @id"
-                    M5.Parameters.AddWithValue("@id", x)
+                    M5.Parameters.AddWithValue("@id", id_usuario)
                     M5.CommandType = CommandType.Text
                     M5.Connection = dbCon2
                     Try
@@ -243,18 +233,14 @@ Partial Public Class form1
                     End Try
                     Estado2 = "Entrada"
 
-                Else
-
-
                 End If
                 dbCon2.Close()
             Loop
 
             myReader.Close()
             myReader = Nothing
-            fecha = Now.Date
             ' Weekday counts from Monday: Case 1 reads the l-prefixed columns.
-            nombre_dia_sem = Weekday(fecha, FirstDayOfWeek.Monday)
+            num_dia_sem = Weekday(Now.Date, FirstDayOfWeek.Monday)
 
             M2 = New MySqlCommand
             M2.Connection = dbCon
@@ -269,7 +255,7 @@ Partial Public Class form1
 
                 ' Each day holds two spans: he1 to hs1 and he2 to hs2. The comparisons below
                 ' assume he1 < hs1 < he2 < hs2.
-                Select Case nombre_dia_sem
+                Select Case num_dia_sem
 
                     Case (1)
 
@@ -448,7 +434,7 @@ Partial Public Class form1
             ' current culture. fecha is stored as "yyyy/MM/dd" text.
             M6 = New MySqlCommand
             M6.CommandText = "INSERT INTO fichajes(codusuario,usuario, fecha,hora,retraso,anticipo,ES) values(@codusuario,@usuario,@fecha,@hora,@retraso,@anticipo,@ES)"
-            M6.Parameters.AddWithValue("@codusuario", x)
+            M6.Parameters.AddWithValue("@codusuario", id_usuario)
             M6.Parameters.AddWithValue("@usuario", If(nom_usu_term2, ""))
             M6.Parameters.AddWithValue("@fecha", dia)
             M6.Parameters.AddWithValue("@hora", CStr(horareal))
@@ -465,7 +451,7 @@ Partial Public Class form1
             End Try
 
             ' Kept after every clocking attempt, whether or not the insert above succeeded.
-            ult_id2 = x
+            ult_id2 = id_usuario
             ult_hora2 = Now
             ToolStripStatusLabel1.Text = "Ultimo registro " & Estado2 & " " & nom_usu_term2 & " a las " & Now.ToString
             dbCon.Close()
@@ -481,11 +467,8 @@ Partial Public Class form1
         tipo = "Fichaje"
         'Fichar, Pedir datos de usuario y huella'
 
-        Dim all As String
-        Dim id_usuario As String
         ' Reads a fingerprint from the reader. UserIdentify matches it to a user.
-        all = NSDK.NDSK_GetHuella()
-        id_usuario = UserIdentify(all)
+        UserIdentify(NSDK.NSDK_GetHuella())
     End Sub
 
 

@@ -10,16 +10,12 @@ Partial Public Class form1
 
         Dim tipo As String
 
-        Dim idemp As String
-        Dim cont As Integer = 0
-        Dim fecha As String
+        Dim nombreemp As String
         Dim empleado As String
         Dim horat As DateTime
 
         Dim entrada, salida As DateTime
         Dim salidaent As DateTime
-
-        fecha = Format(Now.Date, "yyyy/MM/dd")
 
         ' Each connection is closed before Open, because opening a connection that is already open
         ' throws.
@@ -39,7 +35,7 @@ Partial Public Class form1
         Dim strsql As String
 
         ' The table name gets the server.Text suffix, and showgridtotal must build the same name.
-        tabla = "temporal_total" & server.Text & ""
+        tabla = "temporal_total" & server.Text
 
 
         ' Dropping fails when the table does not exist yet, and that error is ignored.
@@ -128,11 +124,9 @@ Partial Public Class form1
             entrada = "00:00:00"
             horat = "00:00:00"
             salida = "00:00:00"
-            salida = "00:00:00"
-            cont = cont + 1
             ' codusuario stores the user's id and usuario stores nombre.
             empleado = objReader2.Item("id")
-            idemp = objReader2.Item("nombre")
+            nombreemp = objReader2.Item("nombre")
 
 
             Dim objCommand4 As New MySqlCommand
@@ -170,12 +164,6 @@ Partial Public Class form1
 
 
                     Try
-
-                    Catch
-                        MsgBox(salida)
-                    End Try
-
-                    Try
                         salidaent = sTiempo(entrada, salida)
 
 
@@ -186,11 +174,11 @@ Partial Public Class form1
                         ' If sTiempo(entrada, salida) throws, the span is taken as 24 hours minus
                         ' sTiempo with the arguments swapped. For example, a swapped result of
                         ' 02:30:00 adds 21:30:00.
-                        Dim nose As DateTime = sTiempo(salida, entrada)
+                        Dim tiempoinverso As DateTime = sTiempo(salida, entrada)
                         salidaent = salidaent.AddHours(24)
-                        salidaent = salidaent.AddHours(-nose.Hour)
-                        salidaent = salidaent.AddMinutes(-nose.Minute)
-                        salidaent = salidaent.AddSeconds(-nose.Second)
+                        salidaent = salidaent.AddHours(-tiempoinverso.Hour)
+                        salidaent = salidaent.AddMinutes(-tiempoinverso.Minute)
+                        salidaent = salidaent.AddSeconds(-tiempoinverso.Second)
 
 
                     End Try
@@ -215,54 +203,49 @@ Partial Public Class form1
             objReader.Close()
             objReader = Nothing
 
-            Dim cadena2, cadena3, cadena4 As String
-            Dim ncadena1 As String
+            Dim horas_trabajadas, minutos, segundos As String
+            Dim horas As String
 
 
-            cadena2 = "0"
-            ncadena1 = "0"
-            cadena3 = "0"
-            cadena4 = "0"
+            horas = "0"
 
             ' horat started from a time-only value, so its Day is 1 until the total passes 24
             ' hours. Each day beyond 1 adds 24 hours; Day 2 with Hour 3 gives 27.
             If horat.Day <> 1 Then
-                ncadena1 = 24 * (horat.Day - 1)
+                horas = 24 * (horat.Day - 1)
 
             End If
 
-            ncadena1 = Int(ncadena1) + horat.Hour
+            horas = Int(horas) + horat.Hour
             ' Hours can run past two digits, so the result looks like "27:05:09", not a time of
             ' day. It is stored as text.
-            If Len(ncadena1) = 1 Then
-                ncadena1 = "0" & ncadena1
+            If Len(horas) = 1 Then
+                horas = "0" & horas
             End If
-            cadena3 = horat.Minute
+            minutos = horat.Minute
 
 
-            If Len(cadena3) = 1 Then
-                cadena3 = "0" & cadena3
-            End If
-
-            cadena4 = horat.Second
-            If Len(cadena4) = 1 Then
-                cadena4 = "0" & cadena4
+            If Len(minutos) = 1 Then
+                minutos = "0" & minutos
             End If
 
-            cadena2 = ncadena1 + ":" + cadena3 + ":" + cadena4
+            segundos = horat.Second
+            If Len(segundos) = 1 Then
+                segundos = "0" & segundos
+            End If
+
+            horas_trabajadas = horas + ":" + minutos + ":" + segundos
 
 
             Dim objCommand22 As New MySqlCommand
-            Dim sqlins As String
 
-            sqlins = "INSERT INTO " & quoteident(tabla) & _
+            objCommand22.CommandText = "INSERT INTO " & quoteident(tabla) & _
             " (codusuario,usuario,fecha_inicio,fecha_fin, horas_trabajadas) values(@codusuario, @usuario, @fecha_inicio, @fecha_fin, @horas_trabajadas)"
-            objCommand22.CommandText = sqlins
             objCommand22.Parameters.AddWithValue("@codusuario", empleado)
-            objCommand22.Parameters.AddWithValue("@usuario", idemp)
+            objCommand22.Parameters.AddWithValue("@usuario", nombreemp)
             objCommand22.Parameters.AddWithValue("@fecha_inicio", fichtotal.fechalistadosemp1.Text)
             objCommand22.Parameters.AddWithValue("@fecha_fin", fichtotal.fechalistadosemp2.Text)
-            objCommand22.Parameters.AddWithValue("@horas_trabajadas", cadena2)
+            objCommand22.Parameters.AddWithValue("@horas_trabajadas", horas_trabajadas)
             objCommand22.CommandType = CommandType.Text
             objCommand22.Connection = dbCon
 
@@ -299,7 +282,6 @@ Partial Public Class form1
         objCommand.Connection = dbCon
         objCommand.CommandText = "SELECT * FROM " & quoteident("temporal_total" & server.Text)
         objCommand.CommandType = CommandType.Text
-        objCommand.Connection = dbCon
 
         objAdapter = New MySqlDataAdapter(objCommand)
         objDataset = New DataSet()

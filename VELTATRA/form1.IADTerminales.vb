@@ -294,13 +294,13 @@ Partial Public Class form1
 #Region "Comandos para KbioMax"
 
     ''' <summary>
-    ''' Sets up terminal zt (1 to 5). When kbio2 is "1" the KBIO2 setup is used, and any other text,
-    ''' empty included, uses the BIOMAX2 setup. Any other zt does nothing.
+    ''' Sets up the terminal (1 to 5). When kbio2 is "1" the KBIO2 setup is used, and any other
+    ''' text, empty included, uses the BIOMAX2 setup. Any other terminal does nothing.
     ''' </summary>
-    Private Sub cmdSetUpBioMax2_Click(ByVal zt As Integer)
+    Private Sub cmdSetUpBioMax2_Click(ByVal terminal As Integer)
 
         Dim res1, res2, res3, res4, res5 As Byte
-        Select Case zt
+        Select Case terminal
             Case 1
                 If kbio2.Text <> "1" Then
 
@@ -360,16 +360,16 @@ Partial Public Class form1
 
 
     ''' <summary>
-    ''' Pulses a digital output on terminal zt with fixed arguments. The status text is set whatever
-    ''' the call returns.
+    ''' Pulses a digital output on the terminal with fixed arguments. The status text is set
+    ''' whatever the call returns.
     ''' </summary>
-    Private Sub cmdActivate3_Click(ByVal zt As Integer)
+    Private Sub cmdActivate3_Click(ByVal terminal As Integer)
 
         Dim res1, res2, res3, res4, res5 As Byte
         Const Port As Byte = 3
         Const dwSeg As Byte = 2
 
-        Select Case zt
+        Select Case terminal
             Case 1
                 res1 = KBIOMAXctl1.ActivateDigitalOutput(Port, dwSeg)
                 ToolStripStatusLabel1.Text = "Pitido Biomax2 EMITIDO"
@@ -507,13 +507,13 @@ Partial Public Class form1
 
 
         ' One query per id. Missing rows leave that terminal's boxes unchanged.
-        For xz As Integer = 1 To 5
+        For terminal As Integer = 1 To 5
 
 
             cmd = New MySqlCommand()
             cmd.Connection = dbCon_local
             cmd.CommandText = "SELECT * FROM confiterminales where id = @id;"
-            cmd.Parameters.AddWithValue("@id", CStr(xz))
+            cmd.Parameters.AddWithValue("@id", CStr(terminal))
             cmd.CommandType = CommandType.Text
             Try
                 reader = cmd.ExecuteReader
@@ -527,7 +527,7 @@ Partial Public Class form1
 
             While reader.Read()
 
-                Select Case xz
+                Select Case terminal
 
                     Case 1
 
@@ -546,12 +546,12 @@ Partial Public Class form1
 
                             ' The port has to be open before the setup and output calls for that
                             ' terminal.
-                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), xz)
+                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), terminal)
                             dat.Show()
                             dat.ListBox1.Items.Add("Activando Dispositivo " & reader.GetValue(reader.GetOrdinal("descripcion")))
 
-                            cmdSetUpBioMax2_Click(xz)
-                            cmdActivate3_Click(xz)
+                            cmdSetUpBioMax2_Click(terminal)
+                            cmdActivate3_Click(terminal)
                             ' Only terminal 1 starts Timer2 and Timer5e, and only terminal 2
                             ' starts Timer6.
                             Timer2.Enabled = True
@@ -568,11 +568,11 @@ Partial Public Class form1
                                 desc2.Text = (reader.GetValue(reader.GetOrdinal("descripcion")))
                             Catch
                             End Try
-                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), xz)
+                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), terminal)
                             dat.Show()
                             dat.ListBox1.Items.Add("Activando Dispositivo " & reader.GetValue(reader.GetOrdinal("descripcion")))
-                            cmdSetUpBioMax2_Click(xz)
-                            cmdActivate3_Click(xz)
+                            cmdSetUpBioMax2_Click(terminal)
+                            cmdActivate3_Click(terminal)
                             Timer6.Enabled = True
                         End If
 
@@ -584,11 +584,11 @@ Partial Public Class form1
                                 desc3.Text = (reader.GetValue(reader.GetOrdinal("descripcion")))
                             Catch
                             End Try
-                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), xz)
+                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), terminal)
                             dat.Show()
                             dat.ListBox1.Items.Add("Activando Dispositivo " & reader.GetValue(reader.GetOrdinal("descripcion")))
-                            cmdSetUpBioMax2_Click(xz)
-                            cmdActivate3_Click(xz)
+                            cmdSetUpBioMax2_Click(terminal)
+                            cmdActivate3_Click(terminal)
                         End If
 
                     Case 4
@@ -601,11 +601,11 @@ Partial Public Class form1
                             Catch
                             End Try
 
-                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), xz)
+                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), terminal)
                             dat.Show()
                             dat.ListBox1.Items.Add("Activando Dispositivo " & reader.GetValue(reader.GetOrdinal("descripcion")))
-                            cmdSetUpBioMax2_Click(xz)
-                            cmdActivate3_Click(xz)
+                            cmdSetUpBioMax2_Click(terminal)
+                            cmdActivate3_Click(terminal)
                         End If
 
                     Case 5
@@ -617,11 +617,11 @@ Partial Public Class form1
                             Catch
                             End Try
 
-                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), xz)
+                            cmdOpenUDP_Click(reader.GetValue(reader.GetOrdinal("ip")), terminal)
                             dat.Show()
                             dat.ListBox1.Items.Add("Activando Dispositivo " & reader.GetValue(reader.GetOrdinal("descripcion")))
-                            cmdSetUpBioMax2_Click(xz)
-                            cmdActivate3_Click(xz)
+                            cmdSetUpBioMax2_Click(terminal)
+                            cmdActivate3_Click(terminal)
                         End If
 
                 End Select

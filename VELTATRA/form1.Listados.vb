@@ -63,8 +63,7 @@ Partial Public Class form1
         editar.Parameters.AddWithValue("@horario", If(x.horario.SelectedIndex > 0, CStr(x.horario.SelectedItem), "0"))
         editar.Parameters.AddWithValue("@activo", CStr(i))
         editar.Parameters.AddWithValue("@id", x.cod.Text)
-        ' 1 is CommandType.Text.
-        editar.CommandType = 1
+        editar.CommandType = CommandType.Text
         editar.Connection = dbCon
         editar.ExecuteNonQuery()
         dbCon.Close()
@@ -86,8 +85,6 @@ Partial Public Class form1
     ''' </summary>
     Public Sub creartablatempfichajesemparaejados()
 
-        Dim y As Date
-
         Dim EOS As String
         Dim fecha As String
         Dim entrada As Date
@@ -96,9 +93,8 @@ Partial Public Class form1
         Dim mis As MySqlCommand
 
         Dim tablenew As String
-        Dim fechareceptor As String
         Dim Tot_Horas As Date
-        Dim identificador As String
+        Dim nombre_usuario As String
         Dim codigo As String
         Dim l, s, pos2 As Integer
         Dim dr As IDataReader
@@ -122,8 +118,6 @@ Partial Public Class form1
         If Not dbCon Is Nothing Then dbCon.Close()
         dbCon.Open()
 
-        y = Now
-        fechareceptor = Format(y.Date, "yyyy/MM/dd")
         tablenew = "temporal"
 
         ToolStripStatusLabel3.Text = "Procesando..."
@@ -136,7 +130,7 @@ Partial Public Class form1
             ' rebuild go on. The table is rebuilt on every run, so it only holds the last listing.
             mis = New MySqlCommand
             mis.CommandText = "drop table " & tablenew
-            mis.CommandType = 1
+            mis.CommandType = CommandType.Text
             mis.Connection = dbCon
             mis.ExecuteNonQuery()
         Catch
@@ -235,7 +229,7 @@ Partial Public Class form1
         ' matching Entrada.
         While dr.Read
 
-            identificador = dr.Item("usuaRIO")
+            nombre_usuario = dr.Item("usuaRIO")
             EOS = dr.Item("ES")
             fecha = dr.Item("fecha")
             ' If the column is null or cannot convert, the row counts as no time. These locals
@@ -303,14 +297,14 @@ Partial Public Class form1
                 mycmd2.CommandText = "INSERT INTO " & tablenew & " (codusuario,usuario,fecha,entrada,salida, horas_trabajadas) values(@codusuario,@usuario,@fecha,@entrada,@salida, @horas)"
                 ' The user code taken from the item text, as in the query above.
                 mycmd2.Parameters.AddWithValue("@codusuario", If(codigo, ""))
-                mycmd2.Parameters.AddWithValue("@usuario", identificador)
+                mycmd2.Parameters.AddWithValue("@usuario", nombre_usuario)
                 mycmd2.Parameters.AddWithValue("@fecha", fecha)
                 ' CStr on a Date uses the current culture's format, so the stored text depends on
                 ' the machine's settings.
                 mycmd2.Parameters.AddWithValue("@entrada", CStr(entrada))
                 mycmd2.Parameters.AddWithValue("@salida", CStr(salida))
                 mycmd2.Parameters.AddWithValue("@horas", CStr(H_TRABAJADA))
-                mycmd2.CommandType = 1
+                mycmd2.CommandType = CommandType.Text
                 mycmd2.Connection = dbCon2
                 mycmd2.ExecuteNonQuery()
                 dbCon2.Close()
@@ -460,7 +454,6 @@ Partial Public Class form1
         cmd.CommandText = "SELECT * FROM temporal"
 
         cmd.CommandType = CommandType.Text
-        cmd.Connection = dbCon
         da = New MySqlDataAdapter(cmd)
         ds = New DataSet
         Try
@@ -507,7 +500,6 @@ Partial Public Class form1
         Dim dr As IDataReader
         Dim cmd2 As MySqlCommand
         Dim dr2 As IDataReader
-        Dim cuenta1, cuenta2 As Integer
 
 
         x.ListBox1.Items.Clear()

@@ -268,7 +268,7 @@ Partial Public Class form1
     ''' Identifies the finger placed for terminal 1 as a clocking.
     ''' </summary>
     Private Sub cmdUserIdentifyBioMax2_Click()
-        UserIdentify(NDSK_GetHuella())
+        UserIdentify(NSDK_GetHuella())
     End Sub
 
     ''' <summary>

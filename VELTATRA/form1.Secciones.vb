@@ -134,10 +134,7 @@ Partial Public Class form1
     Private Sub ComprobacionDeHuellasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComprobacionDeHuellasToolStripMenuItem.Click, ComprobacionDeHuellasToolStripMenuItem1.Click
         textcompro.Text = ""
         tipo = "Comprobacion"
-        Dim currenttemplate As String
-        Dim usuario As String
-        currenttemplate = NSDK.NDSK_GetHuella()
-        usuario = UserIdentify(currenttemplate)
+        UserIdentify(NSDK.NSDK_GetHuella())
         ' The check is done; the next identification clocks again.
         tipo = "Fichaje"
     End Sub
